@@ -1,0 +1,7 @@
+''' <summary>
+''' All layout is in the designer part; the indicator panel starts hidden.
+''' </summary>
+Public Class DataLeft
+
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Controls and layout are built in the designer part; this part adds nothing.
+''' </summary>
+Public Class frmDocStart
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmDubanAnalyse
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

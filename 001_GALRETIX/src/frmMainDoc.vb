@@ -1,0 +1,6 @@
+''' <summary>
+''' No code of its own; controls come from InitializeComponent.
+''' </summary>
+Public Class frmMainDoc
+
+End Class
