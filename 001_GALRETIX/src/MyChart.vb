@@ -6,6 +6,7 @@ Public Class MyChart
     Public mMyChart As MyChart = Nothing
 
     Public mfrmContractN As frmContractN = Nothing
+    Public mfrmContract As frmContract = Nothing
 
     Public Sub getData_01()
         Dim sql_str As String = ""

@@ -9,6 +9,7 @@ Public Class UiData
     Public mInput As String = ""
     Public mQuery As String = ""
     Public mUiData As UiData = Nothing
+    Public mfrmContract As frmContract = Nothing
     Public mBD As DevExpress.XtraBars.Docking2010.Views.BaseDocument = Nothing
     Public mDsData_01 As DataSet = Nothing
     Public mDsData_02 As DataSet = Nothing

@@ -97,7 +97,7 @@ Partial Public Class frmMain
 
                     ' The caption at the top of Load was read from this setting before it is
                     ' overwritten here, so it shows the value saved from the previous run.
-                    My.Settings.WebService = "http://203.0.113.10:8082/"
+                    My.Settings.WebService = My.Settings.WebServiceCloud
 
                     Dim frmX As New frmLoginSass
 

@@ -252,12 +252,12 @@ Partial Public Class frmMain
                     Case "0"
                         Select Case row("UI_TREE_TYPE").ToString
                             Case "1"
-                                addNewfrmMainData("", row("UI_NAME").ToString, row("UI_ID").ToString, row("UI_MID").ToString)
+                                addNewfrmMainData("", row("UI_NAME").ToString, row("UI_ID").ToString, row("UI_MID").ToString, "")
                         End Select
                     Case "2"
                         Select Case row("UI_TREE_TYPE").ToString
                             Case "1"
-                                addNewfrmMainExcel("", row("UI_NAME").ToString, row("UI_ID").ToString, row("UI_MID").ToString)
+                                addNewfrmMainExcel("", row("UI_NAME").ToString, row("UI_ID").ToString, row("UI_MID").ToString, "", Nothing, "")
                         End Select
                     Case "3"
                         Select Case row("UI_TREE_TYPE").ToString
@@ -517,6 +517,27 @@ Partial Public Class frmMain
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Records this session in TNB_LOG_LOGIN in the background; the completion stores the row id in
+    ''' mLogID, which frmMain_FormClosing closes.
+    ''' </summary>
+    Private Sub writeLog()
+        Dim qds As New DatabaseBackDo
+        qds.mType = "writeLog"
+        qds.mForm = Me
+        qds.startRunBGSearch()
+    End Sub
 
-
+    ''' <summary>
+    ''' When the site list names a newer version (G_Version) than this program's own
+    ''' (BarButtonItem11.Tag), hands the update package of that version on the data service to
+    ''' AutoUpdate through its updatelog.txt beside the program, and starts AutoUpdate.
+    ''' </summary>
+    Private Sub checkVersion()
+        If G_Version.Trim = "" OrElse Val(G_Version) <= Val(Me.BarButtonItem11.Tag) Then Return
+        If Not File.Exists(G_StartPath & "AutoUpdate.exe") Then Return
+        Dim sUrl As String = sysParams(7) & "Update/" & G_Version.Trim & ".zip"
+        My.Computer.FileSystem.WriteAllText(G_StartPath & "updatelog.txt", "0|" & sUrl & "|0;;;" & My.Settings.MyLnk & " v" & G_Version.Trim & "|", False, System.Text.Encoding.UTF8)
+        Shell(G_StartPath & "AutoUpdate.exe", AppWinStyle.NormalFocus)
+    End Sub
 End Class

@@ -7,7 +7,6 @@ Partial Public Class frmMainData
     Inherits DevExpress.XtraEditors.XtraForm
 
 
-    Private mSql As String:
 
     Public Sub BarButtonItem6_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItemDo1.ItemClick
 

@@ -709,7 +709,7 @@ Public Class AppDB
         End Try
         Return ds
     End Function
-    Public Shared Function getDataSet(ByVal sysParams As String(), ByVal sql As String, ByVal tTable As String, Optional ByVal strQuery As String = "", Optional ByVal strFieldName As String = "", Optional ByVal strFieldValue As String = "", Optional ByRef WS As localhost.WebService = Nothing) As DataSet
+    Public Shared Function getDataSet(ByVal sysParams As String(), ByVal sql As String, ByVal tTable As Object, Optional ByVal strQuery As String = "", Optional ByVal strFieldName As String = "", Optional ByVal strFieldValue As String = "", Optional ByRef WS As localhost.WebService = Nothing) As DataSet
         Dim ds As New DataSet
         Try
             Dim tField As String = ""

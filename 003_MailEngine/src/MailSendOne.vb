@@ -47,7 +47,7 @@ Public Class MailSendOne
     ''' and read by the running count of non-blank addresses, so it needs at least that many names.
     ''' Returns "ok" after the last successful send, otherwise the latest status or error text.
     ''' </summary>
-    Function sendMail(ByVal sysParams() As String, ByVal sWatchFile As String, ByVal sTo As String, ByVal sToName As String, ByVal sCC As String, ByVal sBcc As String, ByVal sSubject As String, ByVal sCText As String, ByVal sCHtml As String, ByVal sAtts As String, ByVal sDocID As String, ByVal booSms As Boolean, ByVal booMerge As Boolean, ByVal booBCC As Boolean) As String
+    Function sendMail(ByVal sysParams() As String, ByVal sWatchFile As String, ByVal sTo As String, ByVal sToName As String, ByVal sCC As String, ByVal sBcc As String, ByVal sSubject As String, ByVal sCText As String, ByVal sCHtml As String, ByVal sAtts As String, ByVal sDocID As String, Optional ByVal booSms As Boolean = False, Optional ByVal booMerge As Boolean = False, Optional ByVal booBCC As Boolean = False) As String
         Dim SendMsg As String = ""
 
         ' The caller's value is overridden here, so every address is always put in To on its own.

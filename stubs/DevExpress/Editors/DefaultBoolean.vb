@@ -1,0 +1,7 @@
+Namespace DevExpress.Utils
+    Public Enum DefaultBoolean
+        [True] = 0
+        [False] = 1
+        [Default] = 2
+    End Enum
+End Namespace
