@@ -1,5 +1,5 @@
 ' ApplicationLog: the error and SQL log files of DBBase (the class is not in the tree; written from
-' AppDB's calls). Files go to a Log folder beside the running program.
+' AppDB's calls). Files go to a Log folder beside DBBase.dll (the program's folder).
 Imports System.IO
 
 Public Class ApplicationLog
@@ -7,7 +7,7 @@ Public Class ApplicationLog
     Private Shared ReadOnly mLock As New Object
 
     Private Shared Function getLogPath(ByVal sFile As String) As String
-        Dim sPath As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Log")
+        Dim sPath As String = Path.Combine(Path.GetDirectoryName(GetType(ApplicationLog).Assembly.Location), "Log")
         If Not Directory.Exists(sPath) Then Directory.CreateDirectory(sPath)
         Return Path.Combine(sPath, sFile)
     End Function

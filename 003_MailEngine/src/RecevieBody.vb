@@ -483,7 +483,7 @@ Public Class RecevieBody
         End Using
     End Sub
     Private Sub DrawGraphics(ByVal graph As PdfGraphics, ByVal sSignPng As String, iMergeCount As Integer)
-        Using bm As System.Drawing.Bitmap = New System.Drawing.Bitmap(sSignPng)
+        Using bm As System.Drawing.Bitmap = New System.Drawing.Bitmap(sSignPng.Replace("\", System.IO.Path.DirectorySeparatorChar))
             Dim x As Single = bm.Width
             Dim y As Single = bm.Height
             Dim iLeft As Single = (95 + (iMergeCount * 55))
@@ -494,7 +494,7 @@ Public Class RecevieBody
     Private Function AddTextToImg(ByVal sysParams() As String, text As String, ByVal sHash As String, ByVal sDate As String) As String
         Dim sImg As String = ""
         Try
-            Dim img As Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory + "Json\kefosign.png")
+            Dim img As Image = Image.FromFile((AppDomain.CurrentDomain.BaseDirectory + "Json\kefosign.png").Replace("\", System.IO.Path.DirectorySeparatorChar))
             Dim bmp As New Bitmap(img, img.Width, img.Height)
             Dim g As Graphics = Graphics.FromImage(bmp)
             Dim fontsize As Single, wordlength, tempX, tempY, rwidth, rheigth As Single

@@ -24,6 +24,8 @@ Namespace Core
 
         Private _running As Boolean
         Private _abort As Boolean
+        Private _input As Stream
+        Private _disposed As Boolean
 
         Public ReadOnly Property IsRunning As Boolean
             Get
@@ -41,9 +43,13 @@ Namespace Core
             worker.Start()
         End Sub
 
-        ' The worker stops at its next block and reports the download as aborted.
+        ' Closing the response ends a pending read at once; the download is reported as aborted.
         Public Sub AbortDownload()
             _abort = True
+            Try
+                If _input IsNot Nothing Then _input.Close()
+            Catch ex As Exception
+            End Try
         End Sub
 
         Private Sub Download()
@@ -59,6 +65,7 @@ Namespace Core
                         client.Proxy = proxy
                     End If
                     Using input As Stream = client.OpenRead(FileURL)
+                        _input = input
                         Dim totalBytes As Long = 0
                         Long.TryParse(client.ResponseHeaders(HttpResponseHeader.ContentLength), totalBytes)
                         ' FileShare.Delete lets a caller remove the file of an aborted download at once.
@@ -76,16 +83,23 @@ Namespace Core
                     End Using
                 End Using
                 successfull = Not _abort
+            Catch ex As ThreadAbortException
+                ' The program is ending: nothing is left to report to.
+                _running = False
+                Return
             Catch ex As Exception
                 _running = False
-                RaiseEvent DownloadError(Me, New DownloadErrorEventArgs(ex.Message, ex))
+                If Not _abort AndAlso Not _disposed Then RaiseEvent DownloadError(Me, New DownloadErrorEventArgs(ex.Message, ex))
             End Try
+            _input = Nothing
             _running = False
-            RaiseEvent DownloadCompleted(Me, New DownloadCompleteEventArgs(successfull, _abort))
+            ' A disposed component (its form is closing) reports nothing more.
+            If Not _disposed Then RaiseEvent DownloadCompleted(Me, New DownloadCompleteEventArgs(successfull, _abort))
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)
-            _abort = True
+            _disposed = True
+            AbortDownload()
             MyBase.Dispose(disposing)
         End Sub
 

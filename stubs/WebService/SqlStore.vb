@@ -141,7 +141,7 @@ Public Class SqlStore
             Using conn As SqliteConnection = Open(), tr As SqliteTransaction = conn.BeginTransaction
                 For Each dt As DataTable In ds.Tables
                     Dim cols As New List(Of String), keys As New List(Of String)
-                    Using cmd As New SqliteCommand("pragma table_info(" & Quote(dt.TableName) & ")", conn), rd As SqliteDataReader = cmd.ExecuteReader
+                    Using cmd As New SqliteCommand("pragma table_info('" & dt.TableName.Replace("'", "''") & "')", conn), rd As SqliteDataReader = cmd.ExecuteReader
                         While rd.Read
                             cols.Add(rd("name").ToString)
                             If CInt(rd("pk")) > 0 Then keys.Add(rd("name").ToString)

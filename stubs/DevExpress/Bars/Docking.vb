@@ -31,6 +31,7 @@ Namespace DevExpress.XtraBars.Docking
         Public Property MenuManager As Object
         Public ReadOnly Property TopZIndexControls As New List(Of String)
         Public ReadOnly Property HiddenPanels As New List(Of DockPanel)
+        Public ReadOnly Property RootPanels As New List(Of DockPanel)
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit

@@ -108,11 +108,7 @@ Namespace DevExpress.XtraBars
         End Property
         Public Property LargeImage As Image
         Public Property ImageIndex As Integer = -1
-        Public Property ImageUri As New ImageUriOptions()
-    End Class
-
-    Public Class ImageUriOptions
-        Public Property Uri As String = ""
+        Public ReadOnly Property ImageUri As New DevExpress.Utils.DxImageUri()
     End Class
 
     ' A link of an item in a bar, a sub-item or a popup menu.
@@ -245,8 +241,14 @@ Namespace DevExpress.XtraBars
         Public Property PaintStyle As BarItemPaintStyle
         Public Property ImageOptions As BarItemImageOptions
         Public Property ImageIndex As Integer = -1
+        Public ReadOnly Property ImageUri As DevExpress.Utils.DxImageUri
+            Get
+                Return ImageOptions.ImageUri
+            End Get
+        End Property
         Public Property AllowHtmlText As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
-        Public Property SuperTip As Object
+        Public Property SuperTip As DevExpress.Utils.SuperToolTip
+        Public Property RibbonStyle As DevExpress.XtraBars.Ribbon.RibbonItemStyles
         Public Property ItemAppearance As New BarItemAppearances()
         Public Property Manager As BarManager
 
@@ -311,10 +313,10 @@ Namespace DevExpress.XtraBars
     End Class
 
     Public Class BarItemAppearances
-        Public Property Normal As Object
-        Public Property Hovered As Object
-        Public Property Pressed As Object
-        Public Property Disabled As Object
+        Public ReadOnly Property Normal As New DevExpress.Utils.AppearanceObject()
+        Public ReadOnly Property Hovered As New DevExpress.Utils.AppearanceObject()
+        Public ReadOnly Property Pressed As New DevExpress.Utils.AppearanceObject()
+        Public ReadOnly Property Disabled As New DevExpress.Utils.AppearanceObject()
     End Class
 
     Public Class BarButtonItem
@@ -397,7 +399,7 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
         Private mValue As Object
         Public Event EditValueChanged As EventHandler
-        Public Property Edit As Object
+        Public Property Edit As DevExpress.XtraEditors.Repository.RepositoryItem
         Public Property EditWidth As Integer
         Public Property EditValue As Object
             Get
@@ -519,6 +521,7 @@ Namespace DevExpress.XtraBars
             MyBase.New()
             LinksPersistInfo.Changed = AddressOf RefreshLinks
             GripStyle = ToolStripGripStyle.Hidden
+            Stretch = True
         End Sub
         Public Sub New(manager As BarManager, name As String)
             Me.New()
@@ -555,7 +558,7 @@ Namespace DevExpress.XtraBars
     Public Class BarDockControl
         Inherits ToolStripPanel
         Public Property Manager As BarManager
-        Public Property Appearance As New BarItemAppearances()
+        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject()
     End Class
 
     Public Class StandaloneBarDockControl
@@ -578,7 +581,7 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property DockControls As New List(Of BarDockControl)
         Public ReadOnly Property Items As New List(Of BarItem)
         Public ReadOnly Property Bars As New List(Of Bar)
-        Public ReadOnly Property RepositoryItems As New List(Of Object)
+        Public ReadOnly Property RepositoryItems As New List(Of DevExpress.XtraEditors.Repository.RepositoryItem)
         Public Property Form As Control
         Public Property MaxItemId As Integer
         Public Property MainMenu As Bar

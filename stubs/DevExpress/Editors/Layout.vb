@@ -86,6 +86,7 @@ Namespace DevExpress.XtraLayout
         Public Property Padding As Padding
         Public Property Spacing As Padding
         Public ReadOnly Property AppearanceItemCaption As New DevExpress.Utils.AppearanceObject
+        Public Property Image As Image
         Public Property Parent As LayoutControlGroup
 
         Public ReadOnly Property Owner As LayoutControl
@@ -232,6 +233,7 @@ Namespace DevExpress.XtraLayout
         Public Property GroupBordersVisible As Boolean = True
         Public Property EnableIndentsWithoutBorders As DevExpress.Utils.DefaultBoolean
         Public ReadOnly Property OptionsItemText As New OptionsItemText
+        Public Property HeaderButtonsLocation As DevExpress.Utils.GroupElementLocation
         Friend Property RootOf As LayoutControl
 
         ' Adds an item under the others, as wide as the group.
