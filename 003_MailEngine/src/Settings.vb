@@ -1,6 +1,7 @@
 ' My.Settings of MailEngine: the addresses and keys of the SMS and OCR services' HTTP APIs.
-' A program that uses MailEngine can set them in its .exe.config (applicationSettings, section
-' "MailEngine.Settings"); the defaults are the providers' own addresses.
+' A program that uses MailEngine sets them in its .exe.config (applicationSettings, section
+' "MailEngine.Settings"). The defaults are the loopback stand-ins (stubs/Sms, stubs/Ocr); the providers'
+' own APIs are at https://dysmsapi.aliyuncs.com/ and https://api.ai.qq.com/.
 Imports System.Configuration
 
 Public NotInheritable Class Settings
@@ -15,7 +16,7 @@ Public NotInheritable Class Settings
     End Property
 
     ''' <summary>Base address of the SMS provider's API (SendSms).</summary>
-    <ApplicationScopedSetting(), DefaultSettingValue("https://dysmsapi.aliyuncs.com/")>
+    <ApplicationScopedSetting(), DefaultSettingValue("http://127.0.0.1:8084/")>
     Public Property SmsUrl() As String
         Get
             Return CType(Me("SmsUrl"), String)
@@ -46,7 +47,7 @@ Public NotInheritable Class Settings
     End Property
 
     ''' <summary>Base address of the OCR service's API.</summary>
-    <ApplicationScopedSetting(), DefaultSettingValue("https://api.ai.qq.com/")>
+    <ApplicationScopedSetting(), DefaultSettingValue("http://127.0.0.1:8085/")>
     Public Property OcrUrl() As String
         Get
             Return CType(Me("OcrUrl"), String)

@@ -11,7 +11,8 @@ Public Class UpdateTests
     Private Shared Function NewProgramFolder() As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "au_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
-        For Each f As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
+        ' The built program and its libraries lie beside this test assembly (CodeBase: also when shadow-copied).
+        For Each f As String In Directory.GetFiles(Path.GetDirectoryName(New Uri(GetType(UpdateTests).Assembly.CodeBase).LocalPath))
             Dim n As String = Path.GetFileName(f)
             If n.StartsWith("AutoUpdate.exe") OrElse n = "Downloader.dll" OrElse n.StartsWith("ICSharpCode.") OrElse n.StartsWith("System.") Then
                 File.Copy(f, Path.Combine(dir, n))

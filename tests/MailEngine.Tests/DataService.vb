@@ -19,12 +19,13 @@ Public Class DataService
         l.Stop()
         Url = "http://127.0.0.1:" & port & "/"
         Directory.CreateDirectory(mFolder)
-        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebService.exe")
+        Dim dir As String = Path.GetDirectoryName(GetType(DataService).Assembly.Location)
+        Dim exe As String = Path.Combine(dir, "WebService.exe")
         Dim psi As New ProcessStartInfo("mono", """" & exe & """ Url=" & Url & " DataFolder=""" & Path.Combine(mFolder, "Data") & """ FilesFolder=""" & Path.Combine(mFolder, "Files") & """")
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
         psi.RedirectStandardError = True
-        psi.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory
+        psi.WorkingDirectory = dir
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         mProc = Process.Start(psi)
         mProc.BeginOutputReadLine()

@@ -38,7 +38,7 @@ Namespace DevExpress.XtraBars.Alerter
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 
-        Public Property AutoFormDelay As Integer = 7000
+        Private Const AutoFormDelay As Integer = 7000
 
         Public Function Show(owner As Form, caption As String, text As String, hotTrackedText As String, image As Image, tag As Object, autoHide As Boolean) As Form
             Dim info As New AlertInfo(caption, text) With {.HotTrackedText = hotTrackedText, .Image = image, .Tag = tag}
@@ -65,7 +65,7 @@ Namespace DevExpress.XtraBars.Alerter
                                         End Sub
             AddHandler body.Click, click
             If autoHide Then
-                Dim t As New Timer() With {.Interval = Math.Max(AutoFormDelay, 1)}
+                Dim t As New Timer() With {.Interval = AutoFormDelay}
                 AddHandler t.Tick, Sub(s, e)
                                        t.Stop()
                                        If Not f.IsDisposed Then f.Close()

@@ -72,8 +72,6 @@ Namespace DevExpress.XtraBars.Docking
         Public Property SavedDock As DockingStyle
         Public Property SavedIndex As Integer
         Public Property FloatLocation As Point
-        Public Property FloatSize As Size
-        Public Property Options As Object
     End Class
 
     Public Class ControlContainer

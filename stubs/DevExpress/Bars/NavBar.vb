@@ -86,8 +86,6 @@ Namespace DevExpress.XtraNavBar
         End Property
         Public Property Name As String = ""
         Public Property Tag As Object
-        Public Property Hint As String
-        Public Property SmallImage As Image
         Public Property LargeImage As Image
     End Class
 
@@ -167,11 +165,11 @@ Namespace DevExpress.XtraNavBar
 
         Private Const HeaderHeight As Integer = 26
         Private mActive As NavBarGroup
+        Private mInit As Boolean
         Private ReadOnly mHeaders As New Dictionary(Of NavBarGroup, Button)
         Private ReadOnly mLists As New Dictionary(Of NavBarGroup, FlowLayoutPanel)
         Public Event GroupExpanded As NavBarGroupEventHandler
         Public Event LinkClicked As NavBarLinkEventHandler
-        Public Event ActiveGroupChanged As NavBarGroupEventHandler
 
         Public Sub New()
             Groups.Changed = AddressOf Rebuild
@@ -201,10 +199,7 @@ Namespace DevExpress.XtraNavBar
                 mActive = value
                 If value IsNot Nothing Then value.Expanded = True
                 PerformLayout()
-                If value IsNot Nothing Then
-                    RaiseEvent ActiveGroupChanged(Me, New NavBarGroupEventArgs(value))
-                    RaiseEvent GroupExpanded(Me, New NavBarGroupEventArgs(value))
-                End If
+                If value IsNot Nothing AndAlso Not mInit Then RaiseEvent GroupExpanded(Me, New NavBarGroupEventArgs(value))
             End Set
         End Property
 
@@ -232,7 +227,7 @@ Namespace DevExpress.XtraNavBar
                         Dim link = l
                         link.Group = g
                         Dim ib As New Button() With {.FlatStyle = FlatStyle.Flat, .Text = link.Item.Caption, .Visible = link.Item.Visible,
-                            .Image = If(link.Item.SmallImage, link.Item.LargeImage), .TextImageRelation = TextImageRelation.ImageAboveText, .AutoSize = True}
+                            .Image = link.Item.LargeImage, .TextImageRelation = TextImageRelation.ImageAboveText, .AutoSize = True}
                         AddHandler ib.Click, Sub(s, e)
                                                  Dim args As New NavBarLinkEventArgs(link)
                                                  link.Item.RaiseLinkClicked(args)
@@ -256,6 +251,7 @@ Namespace DevExpress.XtraNavBar
             Dim y = 0
             Dim rest = ClientSize.Height - shown.Count * HeaderHeight
             For Each g In Groups
+                If mLists.ContainsKey(g) AndAlso g.ControlContainer IsNot Nothing Then mLists(g).Visible = False
                 Dim content As Control = If(g.ControlContainer, CType(If(mLists.ContainsKey(g), mLists(g), Nothing), Control))
                 If mHeaders.ContainsKey(g) Then
                     Dim b = mHeaders(g)
@@ -274,8 +270,10 @@ Namespace DevExpress.XtraNavBar
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            mInit = True
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            mInit = False
             Rebuild()
         End Sub
     End Class

@@ -84,6 +84,7 @@ Namespace DevExpress.XtraBars.Navigation
         Implements ISupportInitialize
         Private mOld As NavigationPageBase
         Private mSync As Boolean
+        Private mInit As Boolean
         Public Event SelectedPageChanged As SelectedPageChangedEventHandler
 
         Public Sub New()
@@ -100,6 +101,7 @@ Namespace DevExpress.XtraBars.Navigation
             End Get
             Set(value As NavigationPageBase)
                 SelectedTab = value
+                CheckPage()
             End Set
         End Property
         Public Property SelectedPageIndex As Integer
@@ -126,15 +128,22 @@ Namespace DevExpress.XtraBars.Navigation
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             If mSync Then Return
             MyBase.OnSelectedIndexChanged(e)
-            If SelectedPage Is mOld Then Return
+            CheckPage()
+        End Sub
+
+        Private Sub CheckPage()
+            If mSync OrElse mInit OrElse SelectedPage Is mOld Then Return
             Dim old = mOld
             mOld = SelectedPage
             RaiseEvent SelectedPageChanged(Me, New SelectedPageChangedEventArgs(old, mOld))
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            mInit = True
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            mInit = False
+            CheckPage()
         End Sub
     End Class
 

@@ -29,8 +29,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property Caption As String
         Public Property Description As String
         Public Property Tag As Object
-        Public Property Value As Object
-        Public Property Hint As String
         Public Property SuperTip As DevExpress.Utils.SuperToolTip
         Public Property Checked As Boolean
             Get
@@ -112,7 +110,6 @@ Namespace DevExpress.XtraBars.Ribbon
 
     Public Class GalleryAppearances
         Public ReadOnly Property ItemCaptionAppearance As New GalleryItemAppearances()
-        Public ReadOnly Property ItemDescriptionAppearance As New GalleryItemAppearances()
     End Class
 
     ' The gallery of a GalleryControl: its groups and items shown in the control's list view.
@@ -121,7 +118,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Private mUpdate As Integer
         Public Event ItemClick As GalleryItemClickEventHandler
         Public Event ItemDoubleClick As GalleryItemClickEventHandler
-        Public Event ItemCheckedChanged As EventHandler
 
         Friend Sub New(owner As GalleryControl)
             mOwner = owner
@@ -133,7 +129,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property ImageSize As Size = New Size(32, 32)
         Public Property ShowItemText As Boolean
         Public Property ShowGroupCaption As Boolean = True
-        Public Property ItemImageLayout As Object
+        Public Property ItemImageLayout As DevExpress.Utils.Drawing.ImageLayoutMode
         Public Property ShowScrollBar As DevExpress.XtraBars.Ribbon.Gallery.ShowScrollBar
         Public Property ScrollMode As DevExpress.XtraBars.Ribbon.Gallery.GalleryScrollMode
         Public Property AllowMarqueeSelection As Boolean
@@ -167,9 +163,6 @@ Namespace DevExpress.XtraBars.Ribbon
             Dim e As New GalleryItemClickEventArgs(Me, item)
             If twice Then RaiseEvent ItemDoubleClick(Me, e) Else RaiseEvent ItemClick(Me, e)
         End Sub
-        Friend Sub RaiseChecked()
-            RaiseEvent ItemCheckedChanged(Me, EventArgs.Empty)
-        End Sub
 
         ' Puts every group and item into the list view.
         Friend Sub Refresh()
@@ -192,7 +185,7 @@ Namespace DevExpress.XtraBars.Ribbon
                         lv.LargeImageList.Images.Add(it.Image)
                         v.ImageIndex = lv.LargeImageList.Images.Count - 1
                     End If
-                    v.ToolTipText = If(it.Hint, it.Description)
+                    v.ToolTipText = it.Description
                     v.Tag = it
                     it.View = v
                     lv.Items.Add(v)
@@ -213,7 +206,6 @@ Namespace DevExpress.XtraBars.Ribbon
             Controls.Add(List)
             AddHandler List.MouseClick, Sub(s, e) ClickAt(e.Location, False)
             AddHandler List.MouseDoubleClick, Sub(s, e) ClickAt(e.Location, True)
-            AddHandler List.SelectedIndexChanged, Sub(s, e) Gallery.RaiseChecked()
         End Sub
 
         Private Sub ClickAt(p As Point, twice As Boolean)
@@ -223,6 +215,11 @@ Namespace DevExpress.XtraBars.Ribbon
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property Gallery As GalleryControlGallery
+        ' The designer's client panel is not needed: the list view shows the gallery.
+        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            If TypeOf e.Control Is GalleryControlClient Then e.Control.Visible = False
+        End Sub
         Public Property DesignGalleryGroupIndex As Integer
         Public Property MenuManager As Object
         Public Property DesignGalleryItemIndex As Integer
@@ -295,15 +292,9 @@ Namespace DevExpress.XtraBars.Ribbon
 
     Public Class RecentHyperlinkItem
         Inherits RecentItemBase
-        Public Property Link As String
     End Class
 
     Public Class RecentPinItem
-        Inherits RecentItemBase
-        Public Property ShowDescription As Boolean = True
-    End Class
-
-    Public Class RecentButtonItem
         Inherits RecentItemBase
     End Class
 
@@ -352,7 +343,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property Caption As String
         Public Property Name As String
         Public Property SelectedItem As RecentItemBase
-        Public Property PanelPadding As Padding
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject()
         Public ReadOnly Property Items As New RecentItemCollection()
     End Class
@@ -437,7 +427,7 @@ Namespace DevExpress.XtraBars.Ribbon
                     If DirectCast(it, RecentControlContainerItem).ClientHeight > 0 Then cc.Height = DirectCast(it, RecentControlContainerItem).ClientHeight
                     c = cc
                 ElseIf TypeOf it Is RecentSeparatorItem Then
-                    c = New Label() With {.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D, .Height = 2, .Width = host.Width - 8}
+                    c = New Label() With {.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D, .Height = 2, .Width = host.Width - 40}
                 ElseIf TypeOf it Is RecentLabelItem Then
                     c = New Label() With {.Text = it.Caption, .AutoSize = True}
                 ElseIf TypeOf it Is RecentHyperlinkItem Then
@@ -445,7 +435,7 @@ Namespace DevExpress.XtraBars.Ribbon
                 Else
                     Dim text = it.Caption & If(String.IsNullOrEmpty(it.Description), "", vbCrLf & it.Description)
                     Dim b As New Button() With {.Text = text, .Image = it.Glyph, .FlatStyle = FlatStyle.Flat, .TextAlign = ContentAlignment.MiddleLeft,
-                        .ImageAlign = ContentAlignment.MiddleLeft, .TextImageRelation = TextImageRelation.ImageBeforeText, .AutoSize = True, .MinimumSize = New Size(host.Width - 24, 0)}
+                        .ImageAlign = ContentAlignment.MiddleLeft, .TextImageRelation = TextImageRelation.ImageBeforeText, .AutoSize = True, .MinimumSize = New Size(host.Width - 40, 0)}
                     If it Is mTab Then b.BackColor = SystemColors.Highlight : b.ForeColor = SystemColors.HighlightText
                     c = b
                 End If

@@ -175,17 +175,23 @@ Namespace DevExpress.XtraBars
             If Changed IsNot Nothing Then Changed()
         End Sub
 
-        ' Puts a view of each visible link into target, replacing the views that were there.
+        ' Puts a view of each link into target, replacing the views that were there.
         Friend Sub Fill(target As ToolStripItemCollection, inMenu As Boolean)
-            For Each old As ToolStripItem In target
-                Dim l = TryCast(old.Tag, BarItemLink)
-                If l IsNot Nothing Then l.Item.Views.Remove(old)
-            Next
+            Forget(target)
             target.Clear()
             For Each info In Me
                 If info.Link Is Nothing OrElse info.Item Is Nothing Then Continue For
                 If info.Link.BeginGroup AndAlso target.Count > 0 Then target.Add(New ToolStripSeparator())
                 target.Add(info.Item.MakeView(info.Link, inMenu))
+            Next
+        End Sub
+
+        ' Drops the views in items (and their sub-menus) from their items' lists.
+        Private Shared Sub Forget(items As ToolStripItemCollection)
+            For Each old As ToolStripItem In items
+                Dim l = TryCast(old.Tag, BarItemLink)
+                If l IsNot Nothing Then l.Item.Views.Remove(old)
+                If TypeOf old Is ToolStripDropDownItem Then Forget(DirectCast(old, ToolStripDropDownItem).DropDownItems)
             Next
         End Sub
     End Class
@@ -236,7 +242,6 @@ Namespace DevExpress.XtraBars
         Public Property Id As Integer
         Public Property Tag As Object
         Public Property Description As String = ""
-        Public Property Hint As String = ""
         Public Property Alignment As BarItemLinkAlignment
         Public Property PaintStyle As BarItemPaintStyle
         Public Property ImageOptions As BarItemImageOptions
@@ -252,20 +257,9 @@ Namespace DevExpress.XtraBars
         Public Property ItemAppearance As New BarItemAppearances()
         Public Property Manager As BarManager
 
-        Public ReadOnly Property Links As List(Of BarItemLink)
-            Get
-                Return Views.Select(Function(v) DirectCast(v.Tag, BarItemLink)).ToList()
-            End Get
-        End Property
-
-        Public Sub PerformClick()
-            OnClick(Nothing)
-        End Sub
-
         Friend Overridable Sub OnClick(link As BarItemLink)
             Dim e As New ItemClickEventArgs(Me, link)
             RaiseEvent ItemClick(Me, e)
-            If Manager IsNot Nothing Then Manager.RaiseItemClick(e)
         End Sub
 
         Protected Overridable Function CreateView(inMenu As Boolean) As ToolStripItem
@@ -293,10 +287,10 @@ Namespace DevExpress.XtraBars
         Protected Overridable Sub UpdateView(v As ToolStripItem)
             Dim link = DirectCast(v.Tag, BarItemLink)
             v.Text = If(String.IsNullOrEmpty(link.Caption), mCaption, link.Caption)
+            If AllowHtmlText = DevExpress.Utils.DefaultBoolean.True Then v.Text = System.Text.RegularExpressions.Regex.Replace(v.Text, "<[^>]*>", "")
             v.Visible = link.Visible AndAlso (mVisibility = BarItemVisibility.Always OrElse mVisibility = BarItemVisibility.OnlyInRuntime)
             v.Enabled = mEnabled
             v.Image = ImageOptions.Image
-            If Not String.IsNullOrEmpty(Hint) Then v.ToolTipText = Hint
             If Alignment = BarItemLinkAlignment.Right OrElse Alignment = BarItemLinkAlignment.Far Then v.Alignment = ToolStripItemAlignment.Right
             Dim style = If(link.PaintStyle <> BarItemPaintStyle.Standard, link.PaintStyle, PaintStyle)
             If TypeOf v.Owner Is ToolStripDropDown OrElse TypeOf v Is ToolStripMenuItem Then
@@ -329,20 +323,12 @@ Namespace DevExpress.XtraBars
             If manager IsNot Nothing Then manager.Items.Add(Me)
         End Sub
         Public Property ButtonStyle As BarButtonStyle
-        Public Property DropDownControl As PopupMenu
     End Class
 
     Public Class BarCheckItem
         Inherits BarItem
         Private mChecked As Boolean
         Public Event CheckedChanged As ItemClickEventHandler
-        Public Sub New()
-        End Sub
-        Public Sub New(manager As BarManager, checked As Boolean)
-            Me.Manager = manager
-            mChecked = checked
-            If manager IsNot Nothing Then manager.Items.Add(Me)
-        End Sub
         Public Property Checked As Boolean
             Get
                 Return mChecked
@@ -363,7 +349,6 @@ Namespace DevExpress.XtraBars
             End Set
         End Property
         Public Property CheckBoxVisibility As CheckBoxVisibility
-        Public Property GroupIndex As Integer
         Friend Overrides Sub OnClick(link As BarItemLink)
             Checked = Not Checked
             MyBase.OnClick(link)
@@ -379,7 +364,6 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
         Public Property TextAlignment As System.Drawing.StringAlignment
         Public Property Border As Object
-        Public Property AutoSize As Object
         Protected Overrides Function CreateView(inMenu As Boolean) As ToolStripItem
             If inMenu Then Return New ToolStripMenuItem()
             Return New ToolStripLabel()
@@ -437,12 +421,6 @@ Namespace DevExpress.XtraBars
         Public Sub New()
             LinksPersistInfo.Changed = AddressOf RefreshViews
         End Sub
-        Public Sub New(manager As BarManager, caption As String)
-            Me.New()
-            Me.Manager = manager
-            Me.Caption = caption
-            If manager IsNot Nothing Then manager.Items.Add(Me)
-        End Sub
         Public ReadOnly Property LinksPersistInfo As New LinksInfo()
         Public Function AddItem(item As BarItem) As BarItemLink
             Dim info As New LinkPersistInfo(item)
@@ -476,8 +454,6 @@ Namespace DevExpress.XtraBars
 
     Public Class BarListItem
         Inherits BarItem
-        Public Property Strings As New List(Of String)
-        Public Property ItemIndex As Integer = -1
     End Class
 
     Public Class BarToolbarsListItem
@@ -509,9 +485,7 @@ Namespace DevExpress.XtraBars
         Public Property DrawDragBorder As Boolean = True
         Public Property UseWholeRow As Boolean
         Public Property MultiLine As Boolean
-        Public Property AllowRename As Boolean
-        Public Property DisableCustomization As Boolean
-        Public Property DisableClose As Boolean
+        Public Property AllowCollapse As Boolean
     End Class
 
     ' A toolbar of a BarManager: a ToolStrip that the manager puts into the dock control of its DockStyle.
@@ -522,13 +496,7 @@ Namespace DevExpress.XtraBars
             LinksPersistInfo.Changed = AddressOf RefreshLinks
             GripStyle = ToolStripGripStyle.Hidden
             Stretch = True
-        End Sub
-        Public Sub New(manager As BarManager, name As String)
-            Me.New()
-            BarName = name
-            Text = name
-            Me.Manager = manager
-            If manager IsNot Nothing Then manager.Bars.Add(Me)
+            MinimumSize = New Size(0, Control.DefaultFont.Height * 2)
         End Sub
         Public Property BarName As String = ""
         Public Property DockCol As Integer
@@ -541,23 +509,34 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property OptionsBar As New OptionsBar()
         Public Property Manager As BarManager
         Public ReadOnly Property LinksPersistInfo As New LinksInfo()
-        Public Function AddItem(item As BarItem) As BarItemLink
-            Dim info As New LinkPersistInfo(item)
-            LinksPersistInfo.Add(info)
-            Return info.Link
-        End Function
-        Public Sub ClearLinks()
-            LinksPersistInfo.Clear()
-        End Sub
         Friend Sub RefreshLinks()
             LinksPersistInfo.Fill(Items, False)
         End Sub
     End Class
 
-    ' A dock site of the manager's form: the bars of its side are laid out in it.
+    ' A dock site of the manager's form: the bars of its side are laid out in it, one row each, and it takes
+    ' the size of its visible bars.
     Public Class BarDockControl
-        Inherits ToolStripPanel
+        Inherits Panel
         Public Property Manager As BarManager
+
+        Friend Sub AddBar(b As Bar)
+            b.Dock = If(Dock = System.Windows.Forms.DockStyle.Left OrElse Dock = System.Windows.Forms.DockStyle.Right, System.Windows.Forms.DockStyle.Left, System.Windows.Forms.DockStyle.Top)
+            Controls.Add(b)
+            b.BringToFront()
+        End Sub
+
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Dim shown = Controls.OfType(Of Control)().Where(Function(c) c.Visible)
+            If Dock = System.Windows.Forms.DockStyle.Left OrElse Dock = System.Windows.Forms.DockStyle.Right Then
+                Dim w = shown.Sum(Function(c) c.Width)
+                If Width <> w Then Width = w
+            ElseIf Dock = System.Windows.Forms.DockStyle.Top OrElse Dock = System.Windows.Forms.DockStyle.Bottom Then
+                Dim h = shown.Sum(Function(c) c.Height)
+                If Height <> h Then Height = h
+            End If
+        End Sub
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject()
     End Class
 
@@ -568,9 +547,6 @@ Namespace DevExpress.XtraBars
     Public Class BarManager
         Inherits Component
         Implements ISupportInitialize
-
-        Private mInit As Boolean
-        Public Event ItemClick As ItemClickEventHandler
 
         Public Sub New()
         End Sub
@@ -587,40 +563,30 @@ Namespace DevExpress.XtraBars
         Public Property MainMenu As Bar
         Public Property StatusBar As Bar
         Public Property Images As Object
-        Public Property LargeImages As Object
-        Public Property Controller As Object
-        Public Property AllowCustomization As Boolean = True
-        Public Property AllowQuickCustomization As Boolean = True
         Public Property TransparentEditorsMode As DevExpress.Utils.DefaultBoolean
         Public Property MdiMenuMergeStyle As BarMdiMenuMergeStyle
         Public Property DockManager As DevExpress.XtraBars.Docking.DockManager
 
-        Friend Sub RaiseItemClick(e As ItemClickEventArgs)
-            RaiseEvent ItemClick(Me, e)
-        End Sub
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-            mInit = True
         End Sub
 
         ' Gives each item its manager and puts each bar with its links into its dock control.
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            mInit = False
             For Each it In Items
                 it.Manager = Me
             Next
-            For Each b In Bars
+            For Each b In Bars.OrderBy(Function(x) x.DockRow).ThenBy(Function(x) x.DockCol)
                 b.Manager = Me
                 b.RefreshLinks()
                 Dim site As Control = b.StandaloneBarDockControl
                 If site Is Nothing Then
                     Dim want = DockStyleOf(b.DockStyle)
-                    site = DockControls.FirstOrDefault(Function(d) d.Dock = want)
+                    site = DockControls.FirstOrDefault(Function(d) d.Dock = want AndAlso TypeOf d IsNot StandaloneBarDockControl)
                 End If
                 If site Is Nothing Then site = Form
                 If site IsNot Nothing AndAlso b.Parent Is Nothing Then
                     If TypeOf site Is BarDockControl Then
-                        DirectCast(site, BarDockControl).Join(b, b.DockRow)
+                        DirectCast(site, BarDockControl).AddBar(b)
                     Else
                         b.Dock = DockStyleOf(b.DockStyle)
                         site.Controls.Add(b)
@@ -642,6 +608,7 @@ Namespace DevExpress.XtraBars
     ' A context menu of the manager's items.
     Public Class PopupMenu
         Inherits ContextMenuStrip
+        Implements ISupportInitialize
         Public Sub New()
             Init()
         End Sub
@@ -660,14 +627,15 @@ Namespace DevExpress.XtraBars
             LinksPersistInfo.Add(info)
             Return info.Link
         End Function
-        Public Sub ClearLinks()
-            LinksPersistInfo.Clear()
-        End Sub
         Public Sub ShowPopup(p As Point)
             Show(p)
         End Sub
         Public Sub HidePopup()
             Close()
+        End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

@@ -26,13 +26,13 @@ Namespace DevExpress.XtraTab
     Public Class XtraTabPage
         Inherits TabPage
         Public Property Image As Image
-        Public Property PageVisible As Boolean = True
-        Public Property TooltipText As String
     End Class
 
     Public Class XtraTabControl
         Inherits TabControl
+        Implements ISupportInitialize
         Private mPrev As XtraTabPage
+        Private mInit As Boolean
         Private mShowHeader As DevExpress.Utils.DefaultBoolean = DevExpress.Utils.DefaultBoolean.Default
         Public Event SelectedPageChanged As TabPageChangedEventHandler
 
@@ -42,6 +42,7 @@ Namespace DevExpress.XtraTab
             End Get
             Set(value As XtraTabPage)
                 SelectedTab = value
+                CheckPage()
             End Set
         End Property
         Public Property SelectedTabPageIndex As Integer
@@ -50,6 +51,7 @@ Namespace DevExpress.XtraTab
             End Get
             Set(value As Integer)
                 SelectedIndex = value
+                CheckPage()
             End Set
         End Property
         Public Property HeaderLocation As TabHeaderLocation
@@ -74,10 +76,22 @@ Namespace DevExpress.XtraTab
                 End If
             End Set
         End Property
-        Public Property ClosePageButtonShowMode As Object
-
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
+            CheckPage()
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            mInit = True
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            mInit = False
+            CheckPage()
+        End Sub
+
+        ' Raises SelectedPageChanged once for each change of the selected page (after the form's initialization).
+        Private Sub CheckPage()
+            If mInit OrElse SelectedTabPage Is mPrev Then Return
             Dim prev = mPrev
             mPrev = SelectedTabPage
             RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs(prev, mPrev))
@@ -131,8 +145,6 @@ Namespace DevExpress.XtraTabbedMdi
         End Sub
 
         Public ReadOnly Property Pages As New List(Of XtraMdiTabPage)
-        Public Property ClosePageButtonShowMode As Object
-        Public Property HeaderButtonsShowMode As Object
 
         Public Property MdiParent As Form
             Get
@@ -149,12 +161,15 @@ Namespace DevExpress.XtraTabbedMdi
                 mParent.Controls.Add(mStrip)
                 mStrip.BringToFront()
                 Dim client = mParent.Controls.OfType(Of MdiClient)().FirstOrDefault()
-                If client IsNot Nothing Then
-                    AddHandler client.ControlAdded, Sub(s, e) Track(TryCast(e.Control, Form))
-                    AddHandler client.ControlRemoved, Sub(s, e) Untrack(TryCast(e.Control, Form))
-                End If
+                If client IsNot Nothing Then HookClient(client)
+                AddHandler mParent.ControlAdded, Sub(s, e) If TypeOf e.Control Is MdiClient Then HookClient(DirectCast(e.Control, MdiClient))
             End Set
         End Property
+
+        Private Sub HookClient(client As MdiClient)
+            AddHandler client.ControlAdded, Sub(s, e) Track(TryCast(e.Control, Form))
+            AddHandler client.ControlRemoved, Sub(s, e) Untrack(TryCast(e.Control, Form))
+        End Sub
 
         Public Property SelectedPage As XtraMdiTabPage
             Get

@@ -221,8 +221,8 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public Class SeriesPoint
-        Public Property Argument As String
-        Public Property Values As Double()
+        Friend Property Argument As String
+        Friend Property Values As Double()
         Public Property Tag As Object
         Public Sub New(argument As Object, values As Double())
             Me.Argument = If(argument Is Nothing, "", argument.ToString)
@@ -316,6 +316,7 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public Class FreePosition
+        Public Property InnerIndents As New RectPadding
     End Class
 
     Public Class Annotation
@@ -391,24 +392,48 @@ Namespace DevExpress.XtraCharts
 
     Public Class ChartHitInfo
         Public Property SeriesPoint As SeriesPoint
-        Public Property Series As Series
+        Friend Property Series As Series
     End Class
 
     Public Class HotTrackEventArgs
         Inherits EventArgs
         Public Property AdditionalObject As Object
         Public Property HitInfo As ChartHitInfo
-        Public Property Cancel As Boolean
     End Class
 
     Public Delegate Sub HotTrackEventHandler(sender As Object, e As HotTrackEventArgs)
+
+    Public Class SeriesCollection
+        Inherits System.Collections.ObjectModel.Collection(Of Series)
+        Private ReadOnly mOwner As Control
+        Friend Sub New(owner As Control)
+            mOwner = owner
+        End Sub
+        Public Sub AddRange(items As Series())
+            For Each s In items
+                Add(s)
+            Next
+        End Sub
+        Protected Overrides Sub InsertItem(index As Integer, item As Series)
+            MyBase.InsertItem(index, item)
+            mOwner.Invalidate()
+        End Sub
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            mOwner.Invalidate()
+        End Sub
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            mOwner.Invalidate()
+        End Sub
+    End Class
 
     Public Class ChartControl
         Inherits Control
         Implements ISupportInitialize
 
         Private Shared ReadOnly Palette As Color() = {Color.FromArgb(91, 155, 213), Color.FromArgb(237, 125, 49), Color.FromArgb(165, 165, 165), Color.FromArgb(255, 192, 0), Color.FromArgb(68, 114, 196), Color.FromArgb(112, 173, 71), Color.FromArgb(38, 68, 120), Color.FromArgb(158, 72, 14), Color.FromArgb(99, 99, 99), Color.FromArgb(153, 115, 0)}
-        Private ReadOnly mSeries As New List(Of Series)
+        Private ReadOnly mSeries As SeriesCollection
         Private ReadOnly mHits As New List(Of KeyValuePair(Of GraphicsPath, ChartHitInfo))
         Private mHot As SeriesPoint
         Private mDiagram As Object = New XYDiagram
@@ -416,12 +441,13 @@ Namespace DevExpress.XtraCharts
         Public Event ObjectHotTracked As HotTrackEventHandler
 
         Public Sub New()
+            mSeries = New SeriesCollection(Me)
             DoubleBuffered = True
             BackColor = Color.White
             SetStyle(ControlStyles.ResizeRedraw, True)
         End Sub
 
-        Public ReadOnly Property Series As List(Of Series)
+        Public ReadOnly Property Series As SeriesCollection
             Get
                 Return mSeries
             End Get
@@ -433,7 +459,6 @@ Namespace DevExpress.XtraCharts
             Set(value As Series())
                 mSeries.Clear()
                 mSeries.AddRange(value)
-                Invalidate()
             End Set
         End Property
         Public Property SeriesTemplate As New Series
@@ -445,6 +470,7 @@ Namespace DevExpress.XtraCharts
         Public Shadows Property DataBindings As Object
         Public Property AnimationStartMode As ChartAnimationMode
         Public Property CrosshairEnabled As DefaultBoolean = DefaultBoolean.Default
+        Public Property ToolTipController As ToolTipController
         Public Property Diagram As Object
             Get
                 Return mDiagram

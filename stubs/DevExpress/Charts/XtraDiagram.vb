@@ -17,17 +17,53 @@ End Namespace
 Namespace DevExpress.XtraDiagram
 
     Public Class DiagramAppearance
-        Public Property ForeColor As Color = Color.Black
-        Public Property BackColor As Color = Color.FromArgb(91, 155, 213)
-        Public Property Font As Font = Control.DefaultFont
+        Private mFore As Color = Color.Black
+        Private mBack As Color = Color.FromArgb(91, 155, 213)
+        Private mFont As Font = Control.DefaultFont
+        Friend Item As DiagramItem
+        Public Property ForeColor As Color
+            Get
+                Return mFore
+            End Get
+            Set(value As Color)
+                mFore = value
+                Item.Changed()
+            End Set
+        End Property
+        Public Property BackColor As Color
+            Get
+                Return mBack
+            End Get
+            Set(value As Color)
+                mBack = value
+                Item.Changed()
+            End Set
+        End Property
+        Public Property Font As Font
+            Get
+                Return mFont
+            End Get
+            Set(value As Font)
+                mFont = value
+                Item.Changed()
+            End Set
+        End Property
     End Class
 
     Public MustInherit Class DiagramItem
+        Friend Owner As Control
+        Public Sub New()
+            Appearance = New DiagramAppearance With {.Item = Me}
+        End Sub
+        ' Redraws the diagram that shows this item.
+        Friend Sub Changed()
+            If Owner IsNot Nothing Then Owner.Invalidate()
+        End Sub
         Public Property Tag As Object
-        Public Property Position As PointF
-        Public Property Width As Single = 100
-        Public Property Height As Single = 60
-        Public Property Appearance As New DiagramAppearance
+        Friend Property Position As PointF
+        Friend Property Width As Single = 100
+        Friend Property Height As Single = 60
+        Public ReadOnly Property Appearance As DiagramAppearance
         Public Property CanDelete As Boolean = True
         Public Property CanMove As Boolean = True
         Public Property CanCopy As Boolean = True
@@ -44,8 +80,17 @@ Namespace DevExpress.XtraDiagram
     Public Class DiagramShape
         Inherits DiagramItem
         ' "Rectangle" or "Ellipse"
-        Public Property Shape As String = "Rectangle"
-        Public Property Content As String = ""
+        Friend Property Shape As String = "Rectangle"
+        Private mContent As String = ""
+        Public Property Content As String
+            Get
+                Return mContent
+            End Get
+            Set(value As String)
+                mContent = value
+                Changed()
+            End Set
+        End Property
     End Class
 
     Public Class DiagramContainer
@@ -53,7 +98,16 @@ Namespace DevExpress.XtraDiagram
         Public Sub New()
             Appearance.BackColor = Color.FromArgb(235, 240, 248)
         End Sub
-        Public Property Header As String = ""
+        Private mHeader As String = ""
+        Public Property Header As String
+            Get
+                Return mHeader
+            End Get
+            Set(value As String)
+                mHeader = value
+                Changed()
+            End Set
+        End Property
         Public Property ItemsCanAttachConnectorBeginPoint As Boolean = True
         Public Property ItemsCanAttachConnectorEndPoint As Boolean = True
         Public Property ItemsCanChangeParent As Boolean = True
@@ -73,9 +127,38 @@ Namespace DevExpress.XtraDiagram
         Public Sub New()
             Appearance.BackColor = Color.Black
         End Sub
-        Public Property BeginItem As DiagramItem
-        Public Property EndItem As DiagramItem
-        Public Property Content As String = ""
+        Friend Property BeginItem As DiagramItem
+        Friend Property EndItem As DiagramItem
+        Friend Property Content As String = ""
+    End Class
+
+    Public Class DiagramItemCollection
+        Inherits System.Collections.ObjectModel.Collection(Of DiagramItem)
+        Private ReadOnly mOwner As Control
+        Friend Sub New(owner As Control)
+            mOwner = owner
+        End Sub
+        Protected Overrides Sub InsertItem(index As Integer, item As DiagramItem)
+            MyBase.InsertItem(index, item)
+            item.Owner = mOwner
+            mOwner.Invalidate()
+        End Sub
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            mOwner.Invalidate()
+        End Sub
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            mOwner.Invalidate()
+        End Sub
+        ' Takes the given items in place of the present ones.
+        Friend Sub Reset(items As IEnumerable(Of DiagramItem))
+            Dim l = items.ToList
+            Clear()
+            For Each i In l
+                Add(i)
+            Next
+        End Sub
     End Class
 
     Public Class DiagramSelectionChangedEventArgs
@@ -100,7 +183,7 @@ Namespace DevExpress.XtraDiagram
         Inherits Control
         Implements ISupportInitialize
 
-        Private mItems As New List(Of DiagramItem)
+        Private ReadOnly mItems As DiagramItemCollection
         Private ReadOnly mSelected As New List(Of DiagramItem)
         Private mZoom As Single = 1
         Private mOffset As PointF
@@ -110,6 +193,7 @@ Namespace DevExpress.XtraDiagram
         Public Event SelectionChanged As EventHandler(Of DiagramSelectionChangedEventArgs)
 
         Public Sub New()
+            mItems = New DiagramItemCollection(Me)
             DoubleBuffered = True
             BackColor = Color.White
             SetStyle(ControlStyles.ResizeRedraw, True)
@@ -119,15 +203,10 @@ Namespace DevExpress.XtraDiagram
         Public Property OptionsView As New DiagramOptionsView
         Public Property DocumentSource As Object = ""
 
-        Public Property Items As List(Of DiagramItem)
+        Public ReadOnly Property Items As DiagramItemCollection
             Get
                 Return mItems
             End Get
-            Friend Set(value As List(Of DiagramItem))
-                mItems = value
-                mSelected.Clear()
-                Invalidate()
-            End Set
         End Property
 
         Public ReadOnly Property SelectedItems As List(Of DiagramItem)
@@ -216,7 +295,7 @@ Namespace DevExpress.XtraDiagram
         Public Sub LoadDocument(path As String)
             Dim doc As New XmlDocument
             doc.Load(path)
-            Dim items As New List(Of DiagramItem)
+            Dim loaded As New List(Of DiagramItem)
             Dim inv = Globalization.CultureInfo.InvariantCulture
             For Each el As XmlElement In doc.DocumentElement.ChildNodes.OfType(Of XmlElement)()
                 Dim i As DiagramItem
@@ -232,19 +311,20 @@ Namespace DevExpress.XtraDiagram
                 i.Appearance.ForeColor = ColorTranslator.FromHtml(el.GetAttribute("ForeColor"))
                 i.Appearance.BackColor = ColorTranslator.FromHtml(el.GetAttribute("BackColor"))
                 i.Appearance.Font = CType(New FontConverter().ConvertFromInvariantString(el.GetAttribute("Font")), Font)
-                items.Add(i)
+                loaded.Add(i)
             Next
             Dim k = 0
             For Each el As XmlElement In doc.DocumentElement.ChildNodes.OfType(Of XmlElement)()
-                If TypeOf items(k) Is DiagramConnector Then
-                    Dim c = CType(items(k), DiagramConnector)
+                If TypeOf loaded(k) Is DiagramConnector Then
+                    Dim c = CType(loaded(k), DiagramConnector)
                     Dim b = CInt(el.GetAttribute("Begin")), en = CInt(el.GetAttribute("End"))
-                    If b >= 0 AndAlso b < items.Count Then c.BeginItem = items(b)
-                    If en >= 0 AndAlso en < items.Count Then c.EndItem = items(en)
+                    If b >= 0 AndAlso b < loaded.Count Then c.BeginItem = loaded(b)
+                    If en >= 0 AndAlso en < loaded.Count Then c.EndItem = loaded(en)
                 End If
                 k += 1
             Next
-            Items = items
+            mSelected.Clear()
+            mItems.Reset(loaded)
             DocumentSource = path
         End Sub
 
@@ -345,7 +425,12 @@ Namespace DevExpress.XtraDiagram
             Next
             For Each i In mSelected
                 Using p As New Pen(Color.OrangeRed, 2) With {.DashStyle = DashStyle.Dash}
-                    g.DrawRectangle(p, i.Position.X - 2, i.Position.Y - 2, i.Width + 4, i.Height + 4)
+                    Dim c = TryCast(i, DiagramConnector)
+                    If c Is Nothing Then
+                        g.DrawRectangle(p, i.Position.X - 2, i.Position.Y - 2, i.Width + 4, i.Height + 4)
+                    ElseIf c.BeginItem IsNot Nothing AndAlso c.EndItem IsNot Nothing Then
+                        g.DrawLine(p, Center(c.BeginItem), Center(c.EndItem))
+                    End If
                 End Using
             Next
         End Sub
@@ -372,8 +457,9 @@ Namespace DevExpress.XtraDiagram.Designer
             bar.Items.Add(New ToolStripSeparator)
             bar.Items.Add("Open", Nothing, Sub() Diagram.OpenFile())
             bar.Items.Add("Save", Nothing, AddressOf SaveClick)
-            Controls.Add(Diagram)
             Controls.Add(bar)
+            Controls.Add(Diagram)
+            Diagram.BringToFront()
             AddHandler Diagram.SelectionChanged, Sub()
                                                      ' the first selected shape is kept so that Connect can join it to the next one
                                                      If Diagram.PrimarySelection IsNot Nothing AndAlso Not TypeOf Diagram.PrimarySelection Is DevExpress.XtraDiagram.DiagramConnector Then
@@ -425,7 +511,9 @@ Namespace DevExpress.XtraDiagram.Designer
             Dim i = Diagram.PrimarySelection
             If i Is Nothing OrElse Not i.CanDelete Then Return
             Diagram.Items.Remove(i)
-            Diagram.Items.RemoveAll(Function(x) TypeOf x Is DevExpress.XtraDiagram.DiagramConnector AndAlso (CType(x, DevExpress.XtraDiagram.DiagramConnector).BeginItem Is i OrElse CType(x, DevExpress.XtraDiagram.DiagramConnector).EndItem Is i))
+            For Each x In Diagram.Items.OfType(Of DevExpress.XtraDiagram.DiagramConnector)().Where(Function(c) c.BeginItem Is i OrElse c.EndItem Is i).ToList
+                Diagram.Items.Remove(x)
+            Next
             Diagram.ClearSelection()
             Diagram.Invalidate()
         End Sub
@@ -445,10 +533,11 @@ Namespace DevExpress.XtraDiagram.Utils
     Public Class DiagramDesignerUtils
         ' Shows the designer on the diagram's own items; what the designer leaves is what the diagram shows.
         Public Shared Sub RunDesigner(diagram As DevExpress.XtraDiagram.DiagramControl, form As DevExpress.XtraDiagram.Designer.DiagramDesignerForm, owner As IWin32Window)
-            form.Diagram.Items = diagram.Items
+            form.Diagram.Items.Reset(diagram.Items)
             form.Diagram.DocumentSource = diagram.DocumentSource
             form.ShowDialog(owner)
-            diagram.Items = form.Diagram.Items
+            diagram.ClearSelection()
+            diagram.Items.Reset(form.Diagram.Items)
             diagram.DocumentSource = form.Diagram.DocumentSource
             diagram.ClearSelection()
             diagram.FitToPage()

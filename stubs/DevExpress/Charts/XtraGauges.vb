@@ -31,7 +31,7 @@ End Namespace
 
 Namespace DevExpress.XtraGauges.Core.Drawing
     Public Class SolidBrushObject
-        Public ReadOnly Property Color As Color
+        Friend ReadOnly Property Color As Color
         ' Takes "Color:Name", "Color:#RRGGBB" or "Color:#AARRGGBB".
         Public Sub New(text As String)
             Dim s = If(text, "").Trim
@@ -310,8 +310,8 @@ Namespace DevExpress.XtraGauges.Win.Gauges.Circular
             Next
             Dim tickCol = If(sc.AppearanceMajorTickmark.ContentBrush Is Nothing, Color.White, sc.AppearanceMajorTickmark.ContentBrush.Color)
             Dim txtCol = If(sc.AppearanceTickmarkText.TextBrush Is Nothing, Color.White, sc.AppearanceTickmarkText.TextBrush.Color)
-            Dim tf = If(sc.AppearanceTickmarkText.Font, SystemFonts.DefaultFont)
-            Using p As New Pen(tickCol, 2), tb As New SolidBrush(txtCol)
+            Dim tf0 = If(sc.AppearanceTickmarkText.Font, SystemFonts.DefaultFont)
+            Using p As New Pen(tickCol, 2), tb As New SolidBrush(txtCol), tf As New Font(tf0.FontFamily, tf0.Size * 0.7F, tf0.Style)
                 Dim majors = 10
                 For m = 0 To majors * (sc.MinorTickCount + 1)
                     Dim v = sc.MaxValue * m / (majors * (sc.MinorTickCount + 1))
@@ -321,7 +321,7 @@ Namespace DevExpress.XtraGauges.Win.Gauges.Circular
                     If isMajor Then
                         Dim s = String.Format(sc.MajorTickmark.FormatString, v)
                         Dim sz = g.MeasureString(s, tf)
-                        Dim tp = onArc(a, sc.RadiusX - 16 - sc.MajorTickmark.TextOffset / 2)
+                        Dim tp = onArc(a, sc.RadiusX - 22 - sc.MajorTickmark.TextOffset / 2)
                         g.DrawString(s, tf, tb, tp.X - sz.Width / 2, tp.Y - sz.Height / 2)
                     End If
                 Next

@@ -7,11 +7,7 @@ Imports System.Xml
 Namespace DevExpress.XtraScheduler
 
     Public Enum SchedulerViewType
-        Day
-        Week
         Month
-        WorkWeek
-        FullWeek
     End Enum
 
     Public Enum AppointmentType
@@ -34,7 +30,7 @@ Namespace DevExpress.XtraScheduler
     End Class
 
     Public Class Appointment
-        Public Property Type As AppointmentType
+        Friend Property Type As AppointmentType
         Public Property Start As Date
         Public Property [End] As Date
         Public Property Subject As String = ""
@@ -43,10 +39,10 @@ Namespace DevExpress.XtraScheduler
     End Class
 
     Public Class AppointmentLabel
-        Public Property Id As Object
-        Public Property DisplayName As String
-        Public Property MenuCaption As String
-        Public Property Color As Color
+        Friend Property Id As Object
+        Friend Property DisplayName As String
+        Friend Property MenuCaption As String
+        Friend Property Color As Color
     End Class
 
     Public Class AppointmentLabelCollection
@@ -141,7 +137,7 @@ Namespace DevExpress.XtraScheduler
             Columns.Add("Description", 400)
         End Sub
 
-        Public Property ActiveViewType As SchedulerViewType = SchedulerViewType.Day
+        Public Property ActiveViewType As SchedulerViewType = SchedulerViewType.Month
         Public ReadOnly Property Views As New SchedulerViewRepository
 
         Public Property DataStorage As SchedulerStorage
@@ -194,8 +190,8 @@ Namespace DevExpress.XtraScheduler
 
         Public Sub DeleteSelectedAppointments()
             If mStorage Is Nothing Then Return
-            For Each it As ListViewItem In SelectedItems
-                mStorage.Appointments.Items.Remove(CType(it.Tag, Appointment))
+            For Each it As ListViewItem In Items
+                If it.Selected Then mStorage.Appointments.Items.Remove(CType(it.Tag, Appointment))
             Next
             RefreshAppointments()
         End Sub

@@ -1,3 +1,4 @@
+' Stand-in for DevExpress.Utils.DefaultBoolean (DevExpress WinForms suite, not served): the three-state switch of its options.
 Namespace DevExpress.Utils
     Public Enum DefaultBoolean
         [True] = 0

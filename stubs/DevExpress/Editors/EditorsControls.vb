@@ -232,6 +232,11 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Class LookUpColumnInfoCollection
         Inherits System.Collections.ObjectModel.Collection(Of LookUpColumnInfo)
+        Default Public Overloads ReadOnly Property Item(fieldName As String) As LookUpColumnInfo
+            Get
+                Return Me.FirstOrDefault(Function(c) c.FieldName = fieldName)
+            End Get
+        End Property
         Public Sub AddRange(cols As LookUpColumnInfo())
             For Each c In cols
                 Add(c)

@@ -130,6 +130,16 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
+        Protected Overrides Sub OnBackColorChanged(e As EventArgs)
+            MyBase.OnBackColorChanged(e)
+            If mEditor IsNot Nothing Then mEditor.BackColor = BackColor
+        End Sub
+
+        Protected Overrides Sub OnForeColorChanged(e As EventArgs)
+            MyBase.OnForeColorChanged(e)
+            If mEditor IsNot Nothing Then mEditor.ForeColor = ForeColor
+        End Sub
+
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e)
             If mEditor IsNot Nothing AndAlso mEditor.CanFocus Then mEditor.Focus()
@@ -256,7 +266,7 @@ Namespace DevExpress.XtraEditors
                 If Not ShowsButton(b) Then Continue For
                 Dim eb = b
                 Dim btn As New Button With {.Text = If(String.IsNullOrEmpty(b.Caption), ButtonGlyph(b.Kind), b.Caption), .Enabled = b.Enabled, .Tag = b,
-                    .Margin = Padding.Empty, .Height = 20, .Width = If(b.Width > 0, b.Width, 22), .Image = b.Image, .FlatStyle = FlatStyle.Flat, .TabStop = False}
+                    .Margin = Padding.Empty, .Padding = Padding.Empty, .Height = 20, .Width = If(b.Width > 0, b.Width, 24), .Image = b.Image, .FlatStyle = FlatStyle.Flat, .TabStop = False}
                 If Not mEditor.Visible Then btn.Dock = DockStyle.Fill
                 AddHandler btn.Click, Sub(s, e) PerformClick(eb)
                 mButtons.Controls.Add(btn)
@@ -286,7 +296,7 @@ Namespace DevExpress.XtraEditors
         End Function
         Protected Overrides Function ShowsButton(b As EditorButton) As Boolean
             ' The inner drop-down list draws its own arrow.
-            Return b.Visible AndAlso Not (TypeOf mEditor Is ComboBox AndAlso (b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.DropDown OrElse b.Kind = ButtonPredefines.Down))
+            Return b.Visible AndAlso Not (TypeOf mEditor Is ComboBox AndAlso (b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.DropDown OrElse b.Kind = ButtonPredefines.Down OrElse b.Kind < 0))
         End Function
         Public Overridable Sub ShowPopup()
             Dim cb = TryCast(mEditor, ComboBox)
@@ -359,6 +369,15 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        Public Overrides Property Text As String
+            Get
+                Return mProps.GetDisplayText(EditValue)
+            End Get
+            Set(value As String)
+                EditValue = value
+            End Set
+        End Property
+
         Public Property SelectedItem As Object
             Get
                 Return Combo.SelectedItem
@@ -395,8 +414,33 @@ Namespace DevExpress.XtraEditors
     Public Class LookUpEditBase
         Inherits PopupBaseEdit
         Protected Overrides Function CreateEditor() As Control
-            Return New ComboBox With {.FlatStyle = FlatStyle.Flat, .DropDownStyle = ComboBoxStyle.DropDownList}
+            Return New LookUpList With {.FlatStyle = FlatStyle.Flat, .DropDownStyle = ComboBoxStyle.DropDownList}
         End Function
+
+        ' The list of a lookup: tells when a selection comes from binding to its rows rather than from the user.
+        Protected Class LookUpList
+            Inherits ComboBox
+            Public Property Binding As Boolean
+            Public Event Rebound As EventHandler
+            Private Sub Bind(action As Action)
+                Binding = True
+                Try
+                    action()
+                Finally
+                    Binding = False
+                End Try
+                RaiseEvent Rebound(Me, EventArgs.Empty)
+            End Sub
+            Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+                Bind(Sub() MyBase.OnBindingContextChanged(e))
+            End Sub
+            Protected Overrides Sub OnDataSourceChanged(e As EventArgs)
+                Bind(Sub() MyBase.OnDataSourceChanged(e))
+            End Sub
+            Protected Overrides Sub OnHandleCreated(e As EventArgs)
+                Bind(Sub() MyBase.OnHandleCreated(e))
+            End Sub
+        End Class
     End Class
 
     Public Class LookUpEdit
@@ -404,7 +448,7 @@ Namespace DevExpress.XtraEditors
 
         Public Sub New()
             AddHandler Combo.SelectedIndexChanged, AddressOf ComboSelected
-            AddHandler Combo.BindingContextChanged, Sub(s, e) ShowValue(EditValue)
+            AddHandler CType(Combo, LookUpList).Rebound, Sub(s, e) ShowValue(EditValue)
             ApplyProperties()
         End Sub
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
@@ -435,7 +479,7 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Private Sub ComboSelected(sender As Object, e As EventArgs)
-            If Not mSyncing AndAlso Combo.SelectedIndex >= 0 Then SetEditValue(ValueOf(Combo.SelectedItem), True)
+            If Not mSyncing AndAlso Not CType(Combo, LookUpList).Binding AndAlso Combo.SelectedIndex >= 0 Then SetEditValue(ValueOf(Combo.SelectedItem), True)
         End Sub
 
         Protected Overrides Sub ShowValue(value As Object)

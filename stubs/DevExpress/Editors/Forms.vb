@@ -142,9 +142,21 @@ Namespace DevExpress.XtraEditors
 
     Public Class LabelControl
         Inherits Label
+        Private mAutoSizeMode As LabelAutoSizeMode
+        Public Sub New()
+            AutoSize = True
+        End Sub
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public Property StyleController As Object
         Public Property AutoSizeMode As LabelAutoSizeMode
+            Get
+                Return mAutoSizeMode
+            End Get
+            Set(value As LabelAutoSizeMode)
+                mAutoSizeMode = value
+                AutoSize = value = LabelAutoSizeMode.Default OrElse value = LabelAutoSizeMode.Horizontal
+            End Set
+        End Property
         Public Property LineVisible As Boolean
         Public Property AllowHtmlString As Boolean
         Public Property ToolTip As String
@@ -159,6 +171,11 @@ Namespace DevExpress.XtraEditors
 
     Public Class PanelControl
         Inherits Panel
+        Implements ISupportInitialize
+        Private Sub InitBegin() Implements ISupportInitialize.BeginInit
+        End Sub
+        Private Sub InitEnd() Implements ISupportInitialize.EndInit
+        End Sub
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
         Public Property ContentImage As Image
@@ -167,6 +184,11 @@ Namespace DevExpress.XtraEditors
 
     Public Class GroupControl
         Inherits GroupBox
+        Implements ISupportInitialize
+        Private Sub InitBegin() Implements ISupportInitialize.BeginInit
+        End Sub
+        Private Sub InitEnd() Implements ISupportInitialize.EndInit
+        End Sub
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property AppearanceCaption As New DevExpress.Utils.AppearanceObject
         Public Property ShowCaption As Boolean = True

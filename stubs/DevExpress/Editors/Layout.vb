@@ -302,6 +302,10 @@ Namespace DevExpress.XtraLayout
             Return mRoot.AddItem()
         End Function
 
+        Public Sub Clear()
+            mRoot.Clear()
+        End Sub
+
         Public Overrides Sub Refresh()
             PerformLayout()
             MyBase.Refresh()

@@ -15,6 +15,11 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
 
     Public Class DXErrorProvider
         Inherits ErrorProvider
+        Implements ISupportInitialize
+        Private Sub InitBegin() Implements ISupportInitialize.BeginInit
+        End Sub
+        Private Sub InitEnd() Implements ISupportInitialize.EndInit
+        End Sub
         Private ReadOnly mErrors As New Dictionary(Of Control, String)
         Public Sub New()
         End Sub
@@ -86,6 +91,11 @@ Namespace DevExpress.XtraEditors
 
     Public Class SplitContainerControl
         Inherits SplitContainer
+        Implements ISupportInitialize
+        Private Sub InitBegin() Implements ISupportInitialize.BeginInit
+        End Sub
+        Private Sub InitEnd() Implements ISupportInitialize.EndInit
+        End Sub
         Private mPosition As Integer
         Private mCollapsed As Boolean
         Private mVisibility As SplitPanelVisibility
@@ -163,6 +173,11 @@ Namespace DevExpress.XtraEditors
 
     Public Class BaseListBoxControl
         Inherits ListBox
+        Implements ISupportInitialize
+        Private Sub InitBegin() Implements ISupportInitialize.BeginInit
+        End Sub
+        Private Sub InitEnd() Implements ISupportInitialize.EndInit
+        End Sub
         Public Class SelectedItemCollection
             Inherits List(Of Object)
         End Class
@@ -463,6 +478,11 @@ Namespace DevExpress.XtraWaitForm
             Description = "Loading ..."
         End Sub
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceCaption As New DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property AppearanceDescription As New DevExpress.Utils.AppearanceObject
+        Public Property ImageHorzOffset As Integer
+        Public Property ContentAlignment As ContentAlignment
+        Public Property StyleController As Object
         Public Property WaitAnimationType As DevExpress.Utils.Animation.WaitingAnimatorType
         Public Property BarAnimationElementThickness As Integer
         Public Property ShowCaption As Boolean = True

@@ -357,6 +357,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property Minimum As Integer
         Public Property Maximum As Integer = 10
         Public Property Middle As Integer
+        Public Property LargeChange As Integer
         Public Property ScrollThumbStyle As Integer
     End Class
 
@@ -370,6 +371,7 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemSearchControl
         Inherits RepositoryItemButtonEdit
         Public Property Client As Object
+        Public Property ShowToolTipForTrimmedText As DevExpress.Utils.DefaultBoolean
         Public Property ShowSearchButton As Boolean = True
         Public Property ShowClearButton As Boolean = True
         Public Property FindDelay As Integer

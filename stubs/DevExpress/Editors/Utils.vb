@@ -42,6 +42,7 @@ Namespace DevExpress.Utils
         Public Property UseTextOptions As Boolean
         Public Property UseImage As Boolean
         Public Property UseBorderColor As Boolean
+        Public Property UseLinkColor As Boolean
     End Class
 
     Public Class TextOptions
@@ -57,6 +58,7 @@ Namespace DevExpress.Utils
         Public Property BackColor2 As Color
         Public Property ForeColor As Color
         Public Property BorderColor As Color
+        Public Property LinkColor As Color
         Public Property Image As Image
         Public ReadOnly Property Options As New AppearanceOptions
         Public ReadOnly Property TextOptions As New TextOptions
@@ -112,6 +114,7 @@ Namespace DevExpress.Utils
     End Class
 
     Public Class ToolTipItem
+        Public Property LeftIndent As Integer
         Public Property Text As String
         Public Property Image As Image
         Public ReadOnly Property Appearance As New AppearanceObject
@@ -188,6 +191,9 @@ Namespace DevExpress.Utils
         Public Sub ShowHint(text As String, location As Point)
             Dim f = Form.ActiveForm
             If f IsNot Nothing Then mTip.Show(text, f, f.PointToClient(location), 3000)
+        End Sub
+        Public Sub ShowHint(info As ToolTipControlInfo)
+            ShowHint(info.Text, Cursor.Position)
         End Sub
         Public Sub HideHint()
             Dim f = Form.ActiveForm

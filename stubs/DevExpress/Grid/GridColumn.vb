@@ -26,8 +26,9 @@ Namespace DevExpress.XtraGrid.Columns
     Public Class GridColumn
         Inherits Component
         Private mCaption As String
-        Private mVisibleIndex As Integer = -1
+        Friend mVisibleIndex As Integer = -1
         Private mWidth As Integer = 75
+        Private mGroupIndex As Integer = -1
         Friend mView As ColumnView
         Friend GridCol As DataGridViewColumn
 
@@ -38,7 +39,6 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property Name As String
         Public Property Tag As Object
         Public Property FieldName As String
-        Public Property GroupIndex As Integer = -1
         Public ReadOnly Property OptionsColumn As OptionsColumn
         Public ReadOnly Property OptionsEditForm As New OptionsColumnEditForm
         Public ReadOnly Property AppearanceCell As New DevExpress.Utils.AppearanceObject
@@ -80,8 +80,19 @@ Namespace DevExpress.XtraGrid.Columns
                 Return mVisibleIndex
             End Get
             Set(value As Integer)
-                mVisibleIndex = value
-                If mView IsNot Nothing Then mView.ArrangeColumns()
+                If mView Is Nothing Then
+                    mVisibleIndex = value
+                    Return
+                End If
+                ' As in the grid: the column takes that place among the visible ones, which are numbered again from 0.
+                Dim shown As List(Of GridColumn) = mView.VisibleColumns
+                shown.Remove(Me)
+                mVisibleIndex = -1
+                If value >= 0 Then shown.Insert(Math.Min(value, shown.Count), Me)
+                For i As Integer = 0 To shown.Count - 1
+                    shown(i).mVisibleIndex = i
+                Next
+                mView.ArrangeColumns()
             End Set
         End Property
 
@@ -93,6 +104,17 @@ Namespace DevExpress.XtraGrid.Columns
             Set(value As Integer)
                 mWidth = value
                 If GridCol IsNot Nothing Then GridCol.Width = Math.Max(value, 2)
+            End Set
+        End Property
+
+        ' Rows of one group stand together: the grid sorts on a grouped column.
+        Public Property GroupIndex As Integer
+            Get
+                Return mGroupIndex
+            End Get
+            Set(value As Integer)
+                mGroupIndex = value
+                If value >= 0 Then SortOrder = DevExpress.Data.ColumnSortOrder.Ascending
             End Set
         End Property
 
@@ -181,6 +203,9 @@ Namespace DevExpress.XtraGrid.Columns
 
     Public Class LayoutViewColumn
         Inherits GridColumn
+        Public Sub New()
+            mVisibleIndex = 0
+        End Sub
         Public Property LayoutViewField As DevExpress.XtraGrid.Views.Layout.LayoutViewField
     End Class
 End Namespace

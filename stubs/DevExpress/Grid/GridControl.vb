@@ -5,8 +5,8 @@ Imports DevExpress.XtraGrid.Views.Base
 Namespace DevExpress.XtraGrid
     Public Class GridControl
         Inherits DataGridView
+        Implements DevExpress.XtraEditors.ISearchControlClient
         Public Const InvalidRowHandle As Integer = Integer.MinValue
-        Public Const NewItemRowHandle As Integer = -2147483647
         Public Const AutoFilterRowHandle As Integer = -2147483646
         Private mMainView As BaseView
 
@@ -17,6 +17,7 @@ Namespace DevExpress.XtraGrid
             SelectionMode = DataGridViewSelectionMode.FullRowSelect
             MultiSelect = False
             BackgroundColor = SystemColors.Window
+            BindingContext = New BindingContext()
         End Sub
 
         Public ReadOnly Property ViewCollection As New List(Of BaseView)
@@ -48,11 +49,25 @@ Namespace DevExpress.XtraGrid
                 Return MyBase.DataSource
             End Get
             Set(value As Object)
-                If mMainView IsNot Nothing Then mMainView.BeforeBind(value)
+                If mMainView Is Nothing Then MainView = New Views.Grid.GridView()
+                mMainView.BeforeBind(value)
                 If value Is MyBase.DataSource Then MyBase.DataSource = Nothing
                 MyBase.DataSource = value
             End Set
         End Property
+
+        ' A search control's text keeps the rows that hold it in some column (the bound table's view is filtered).
+        Public Sub ApplyFindFilter(text As String) Implements DevExpress.XtraEditors.ISearchControlClient.ApplyFindFilter
+            If MyBase.DataSource Is Nothing Then Return
+            Dim v As DataView = TryCast(CType(BindingContext(MyBase.DataSource, DataMember), CurrencyManager).List, DataView)
+            If v Is Nothing Then Return
+            If String.IsNullOrEmpty(text) Then
+                v.RowFilter = ""
+                Return
+            End If
+            Dim pattern As String = "'%" & System.Text.RegularExpressions.Regex.Replace(text.Replace("'", "''"), "[\[\]%*]", "[$0]") & "%'"
+            v.RowFilter = String.Join(" OR ", v.Table.Columns.Cast(Of DataColumn)().Where(Function(c) c.DataType IsNot GetType(Byte())).Select(Function(c) "CONVERT([" & c.ColumnName.Replace("]", "\]") & "], 'System.String') LIKE " & pattern))
+        End Sub
 
         Protected Overrides Sub OnClick(e As EventArgs)
             MyBase.OnClick(e)
@@ -97,6 +112,7 @@ Namespace DevExpress.XtraGrid
         Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
             e.ThrowException = False
             MyBase.OnDataError(False, e)
+            If mMainView IsNot Nothing Then mMainView.OnGridDataError(e)
         End Sub
     End Class
 

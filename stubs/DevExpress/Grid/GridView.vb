@@ -207,11 +207,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Appearance = New GridViewAppearances(Me)
         End Sub
 
-        Public Sub New(grid As GridControl)
-            Me.New()
-            GridControl = grid
-        End Sub
-
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
         Public ReadOnly Property OptionsView As New GridOptionsView
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
@@ -233,6 +228,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If Not IsShown Then Return
             Dim g As GridControl = GridControl
             g.ReadOnly = Not OptionsBehavior.Editable
+            If OptionsBehavior.Editable Then
+                For Each c As GridColumn In Columns
+                    c.Apply()
+                Next
+            End If
             g.ColumnHeadersVisible = OptionsView.ShowColumnHeaders
             g.RowHeadersVisible = OptionsView.ShowIndicator
             If IndicatorWidth > 0 Then g.RowHeadersWidth = IndicatorWidth
@@ -256,17 +256,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim r As New ViewInfo.GridHitInfo
             If Not IsShown Then Return r
             Dim h As DataGridView.HitTestInfo = GridControl.HitTest(pt.X, pt.Y)
-            r.HitPoint = pt
             r.RowHandle = If(h.RowIndex >= 0, h.RowIndex, Global.DevExpress.XtraGrid.GridControl.InvalidRowHandle)
             If h.ColumnIndex >= 0 Then r.Column = ColumnOf(GridControl.Columns(h.ColumnIndex))
             r.InRowCell = h.Type = DataGridViewHitTestType.Cell
             r.InRow = h.RowIndex >= 0 AndAlso (r.InRowCell OrElse h.Type = DataGridViewHitTestType.RowHeader)
-            r.InColumn = h.Type = DataGridViewHitTestType.ColumnHeader
             Return r
-        End Function
-
-        Public Function CalcHitInfo(x As Integer, y As Integer) As ViewInfo.GridHitInfo
-            Return CalcHitInfo(New Point(x, y))
         End Function
 
         Friend Overrides Sub OnGridCellMouseClick(e As DataGridViewCellMouseEventArgs)
@@ -288,17 +282,25 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If a.Font IsNot Nothing Then e.CellStyle.Font = a.Font
         End Sub
 
-        ' An edited cell's new text goes through ValidatingEditor; a rejected value keeps the editor open and shows the error.
-        Friend Overrides Sub OnGridCellValidating(e As DataGridViewCellValidatingEventArgs)
-            If Not GridControl.IsCurrentCellInEditMode Then Return
-            Dim v As New DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs(e.FormattedValue)
+        ' An edited cell's new text goes through ValidatingEditor; a rejected (or unreadable) value goes to InvalidValueException,
+        ' which shows the error and keeps the editor open, unless its handler says to ignore it. True: the value may stand.
+        Private Function ValidateEditor(value As Object, parseError As String) As Boolean
+            Dim v As New DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs(value)
             RaiseEvent ValidatingEditor(Me, v)
-            If v.Valid Then Return
-            Dim x As New DevExpress.XtraEditors.Controls.InvalidValueExceptionEventArgs(v.ErrorText, e.FormattedValue)
+            If v.Valid AndAlso parseError Is Nothing Then Return True
+            Dim x As New DevExpress.XtraEditors.Controls.InvalidValueExceptionEventArgs(If(v.Valid, parseError, v.ErrorText), value)
             RaiseEvent InvalidValueException(Me, x)
-            If x.ExceptionMode = DevExpress.XtraEditors.Controls.ExceptionMode.Ignore Then Return
-            e.Cancel = True
             If x.ExceptionMode = DevExpress.XtraEditors.Controls.ExceptionMode.DisplayError Then MessageBox.Show(x.ErrorText, x.WindowCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return x.ExceptionMode = DevExpress.XtraEditors.Controls.ExceptionMode.Ignore
+        End Function
+
+        Friend Overrides Sub OnGridCellValidating(e As DataGridViewCellValidatingEventArgs)
+            If GridControl.IsCurrentCellInEditMode AndAlso Not ValidateEditor(e.FormattedValue, Nothing) Then e.Cancel = True
+        End Sub
+
+        Friend Overrides Sub OnGridDataError(e As DataGridViewDataErrorEventArgs)
+            If Not GridControl.IsCurrentCellInEditMode OrElse GridControl.EditingControl Is Nothing Then Return
+            If ValidateEditor(GridControl.EditingControl.Text, If(e.Exception Is Nothing, "", e.Exception.Message)) Then GridControl.CancelEdit()
         End Sub
 
         Friend Overrides Sub OnGridRowPostPaint(e As DataGridViewRowPostPaintEventArgs)
@@ -317,11 +319,9 @@ End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
     Public Class GridHitInfo
-        Public Property HitPoint As Point
         Public Property RowHandle As Integer = Global.DevExpress.XtraGrid.GridControl.InvalidRowHandle
         Public Property Column As GridColumn
         Public Property InRow As Boolean
         Public Property InRowCell As Boolean
-        Public Property InColumn As Boolean
     End Class
 End Namespace

@@ -24,7 +24,6 @@ Namespace DevExpress.XtraGrid.Views.Tile
     Public Class TileViewAppearances
         Public ReadOnly Property GroupText As New AppearanceObject
         Public ReadOnly Property ItemFocused As New AppearanceObject
-        Public ReadOnly Property ItemNormal As New AppearanceObject
     End Class
 
     Public Class TileViewItemElement
@@ -146,7 +145,6 @@ Namespace DevExpress.XtraGrid.Views.Layout
 
     Public Class LayoutViewAppearances
         Public ReadOnly Property FieldValue As New AppearanceObject
-        Public ReadOnly Property FieldCaption As New AppearanceObject
     End Class
 
     Public Class LayoutViewField
@@ -176,6 +174,12 @@ Namespace DevExpress.XtraGrid.Views.Layout
             If IsShown Then GridControl.ReadOnly = Not OptionsBehavior.Editable
         End Sub
 
+        ' A card shows every column whose field is not among the hidden items.
+        Friend Overrides Function IsColumnShown(column As GridColumn) As Boolean
+            Dim c As LayoutViewColumn = TryCast(column, LayoutViewColumn)
+            Return c Is Nothing OrElse c.LayoutViewField Is Nothing OrElse Not HiddenItems.Contains(c.LayoutViewField)
+        End Function
+
         Public Function CalcHitInfo(pt As Point) As ViewInfo.LayoutViewHitInfo
             Dim r As New ViewInfo.LayoutViewHitInfo
             If Not IsShown Then Return r
@@ -183,7 +187,6 @@ Namespace DevExpress.XtraGrid.Views.Layout
             r.RowHandle = If(h.RowIndex >= 0, h.RowIndex, Global.DevExpress.XtraGrid.GridControl.InvalidRowHandle)
             r.InCard = h.RowIndex >= 0
             If h.ColumnIndex >= 0 Then r.Column = ColumnOf(GridControl.Columns(h.ColumnIndex))
-            r.InField = r.InCard AndAlso r.Column IsNot Nothing
             Return r
         End Function
     End Class
@@ -194,6 +197,5 @@ Namespace DevExpress.XtraGrid.Views.Layout.ViewInfo
         Public Property RowHandle As Integer = Global.DevExpress.XtraGrid.GridControl.InvalidRowHandle
         Public Property Column As GridColumn
         Public Property InCard As Boolean
-        Public Property InField As Boolean
     End Class
 End Namespace

@@ -42,11 +42,13 @@ Namespace DevExpress.XtraTreeList
 
     Public Class TreeList
         Inherits TreeView
-        Implements ISupportInitialize
+        Implements ISupportInitialize, DevExpress.XtraEditors.ISearchControlClient
         Private mDataSource As Object
         Private mKeyFieldName As String = "ID"
         Private mParentFieldName As String = "ParentID"
         Private mOldNode As TreeListNode
+        Private mBuilding As Boolean
+        Private mFindText As String = ""
 
         Public Event FocusedNodeChanged As FocusedNodeChangedEventHandler
 
@@ -76,7 +78,11 @@ Namespace DevExpress.XtraTreeList
                 Return mDataSource
             End Get
             Set(value As Object)
+                Dim oldList As IBindingList = TryCast(ListBindingHelper.GetList(mDataSource), IBindingList)
+                If oldList IsNot Nothing Then RemoveHandler oldList.ListChanged, AddressOf OnListChanged
                 mDataSource = value
+                Dim newList As IBindingList = TryCast(ListBindingHelper.GetList(value), IBindingList)
+                If newList IsNot Nothing Then AddHandler newList.ListChanged, AddressOf OnListChanged
                 If Columns.Count = 0 AndAlso value IsNot Nothing Then
                     For Each pd As PropertyDescriptor In ListBindingHelper.GetListItemProperties(value)
                         Columns.Add(New TreeListColumn With {.FieldName = pd.Name, .Caption = pd.DisplayName})
@@ -106,9 +112,16 @@ Namespace DevExpress.XtraTreeList
             End Set
         End Property
 
+        Private Sub OnListChanged(sender As Object, e As ListChangedEventArgs)
+            If Not mBuilding Then RefreshDataSource()
+        End Sub
+
         ' Builds the nodes: a record whose parent field holds another record's key becomes that record's child.
-        Public Sub RefreshDataSource()
+        Friend Sub RefreshDataSource()
+            Dim focusedKey As Object = If(FocusedNode Is Nothing, Nothing, FocusedNode.GetValue(mKeyFieldName))
+            Dim refocus As TreeListNode = Nothing
             BeginUpdate()
+            mBuilding = True
             Try
                 MyBase.Nodes.Clear()
                 mOldNode = Nothing
@@ -132,14 +145,43 @@ Namespace DevExpress.XtraTreeList
                         MyBase.Nodes.Add(n)
                     End If
                 Next
+                If mFindText <> "" Then Prune(MyBase.Nodes)
                 For Each n As TreeListNode In all
                     n.Text = n.RowText()
+                    If n.TreeView Is Nothing Then Continue For
+                    If refocus Is Nothing AndAlso focusedKey IsNot Nothing AndAlso Equals(n.GetValue(mKeyFieldName), focusedKey) Then refocus = n
                 Next
             Finally
+                mBuilding = False
                 EndUpdate()
             End Try
-            If MyBase.Nodes.Count > 0 Then SelectedNode = MyBase.Nodes(0)
+            If refocus IsNot Nothing Then
+                mOldNode = refocus
+                SelectedNode = refocus
+            ElseIf MyBase.Nodes.Count > 0 Then
+                SelectedNode = MyBase.Nodes(0)
+            End If
+            OnAfterSelect(New TreeViewEventArgs(SelectedNode))
         End Sub
+
+        ' A search control's text keeps the nodes whose shown values hold it, with their parents.
+        Public Sub ApplyFindFilter(text As String) Implements DevExpress.XtraEditors.ISearchControlClient.ApplyFindFilter
+            mFindText = If(text, "")
+            RefreshDataSource()
+            If mFindText <> "" Then ExpandAll()
+        End Sub
+
+        Private Function Prune(nodes As TreeNodeCollection) As Boolean
+            Dim any As Boolean = False
+            For Each n As TreeListNode In nodes.OfType(Of TreeListNode)().ToList()
+                If Prune(n.Nodes.Inner) OrElse n.RowText().IndexOf(mFindText, StringComparison.OrdinalIgnoreCase) >= 0 Then
+                    any = True
+                Else
+                    n.Remove()
+                End If
+            Next
+            Return any
+        End Function
 
         Friend Sub RefreshTexts()
             For Each n As TreeListNode In AllNodes()
@@ -222,6 +264,7 @@ Namespace DevExpress.XtraTreeList
 
         Protected Overrides Sub OnAfterSelect(e As TreeViewEventArgs)
             MyBase.OnAfterSelect(e)
+            If mBuilding Then Return
             Dim n As TreeListNode = FocusedNode
             If n Is mOldNode Then Return
             Dim old As TreeListNode = mOldNode
@@ -248,12 +291,6 @@ Namespace DevExpress.XtraTreeList.Nodes
 
         Friend ReadOnly Property Record As Object
 
-        Public ReadOnly Property TreeList As TreeList
-            Get
-                Return mTree
-            End Get
-        End Property
-
         Public Shadows ReadOnly Property Nodes As TreeListNodes
             Get
                 Return New TreeListNodes(MyBase.Nodes)
@@ -269,12 +306,6 @@ Namespace DevExpress.XtraTreeList.Nodes
         Public ReadOnly Property ParentNode As TreeListNode
             Get
                 Return TryCast(Parent, TreeListNode)
-            End Get
-        End Property
-
-        Public ReadOnly Property Id As Integer
-            Get
-                Return mTree.AllNodes().IndexOf(Me)
             End Get
         End Property
 
@@ -345,6 +376,11 @@ Namespace DevExpress.XtraTreeList.Nodes
         Friend Sub New(nodes As TreeNodeCollection)
             mNodes = nodes
         End Sub
+        Friend ReadOnly Property Inner As TreeNodeCollection
+            Get
+                Return mNodes
+            End Get
+        End Property
         Public ReadOnly Property Count As Integer
             Get
                 Return mNodes.Count

@@ -98,6 +98,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
         Friend Overridable Sub OnGridCellValidating(e As DataGridViewCellValidatingEventArgs)
         End Sub
+        Friend Overridable Sub OnGridDataError(e As DataGridViewDataErrorEventArgs)
+        End Sub
         Friend Overridable Sub BeforeBind(dataSource As Object)
         End Sub
 
@@ -112,6 +114,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private mSyncing As Integer
         Private mPrevFocused As Integer = Global.DevExpress.XtraGrid.GridControl.InvalidRowHandle
         Private mSettingValue As Boolean
+        Private mRebuilding As Boolean
 
         Public Event FocusedRowChanged As FocusedRowChangedEventHandler
         Public Event CellValueChanged As CellValueChangedEventHandler
@@ -126,7 +129,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public ReadOnly Property VisibleColumns As List(Of GridColumn)
             Get
-                Return Columns.Where(Function(c) c.Visible).OrderBy(Function(c) c.VisibleIndex).ToList()
+                Return Columns.Where(Function(c) c.Visible AndAlso IsColumnShown(c)).OrderBy(Function(c) c.VisibleIndex).ToList()
             End Get
         End Property
 
@@ -144,9 +147,12 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Sub SyncColumns()
             If mSyncing > 0 OrElse Not IsShown Then Return
             Dim g As GridControl = GridControl
+            Dim keep As Integer = g.CurrentCellAddress.Y
+            mRebuilding = True
             g.AutoGenerateColumns = False
             g.Columns.Clear()
-            For Each c As GridColumn In Columns
+            Dim shown As List(Of GridColumn) = VisibleColumns
+            For Each c As GridColumn In shown.Concat(Columns.Where(Function(x) Not shown.Contains(x))).ToList()
                 Dim dc As DataGridViewColumn
                 If c.ColumnType Is GetType(Boolean) Then
                     dc = New DataGridViewCheckBoxColumn()
@@ -164,33 +170,40 @@ Namespace DevExpress.XtraGrid.Views.Base
             Next
             ArrangeColumns()
             ApplyOptions()
+            mRebuilding = False
+            If keep >= 0 Then FocusedRowHandle = keep
         End Sub
 
         Friend Sub ArrangeColumns()
             If mSyncing > 0 OrElse Not IsShown Then Return
-            Dim i As Integer = 0
-            For Each c As GridColumn In VisibleColumns
-                If c.GridCol Is Nothing Then Continue For
-                c.GridCol.Visible = True
-                c.GridCol.DisplayIndex = i
-                i += 1
+            ' The grid's columns stand in VisibleIndex order (rebuilt when that order changes), hidden ones last.
+            Dim shown As List(Of GridColumn) = VisibleColumns
+            For i As Integer = 0 To shown.Count - 1
+                If shown(i).GridCol Is Nothing OrElse shown(i).GridCol.Index <> i Then
+                    SyncColumns()
+                    Return
+                End If
             Next
             For Each c As GridColumn In Columns
-                If c.GridCol IsNot Nothing AndAlso Not c.Visible Then c.GridCol.Visible = False
+                If c.GridCol IsNot Nothing Then c.GridCol.Visible = shown.Contains(c)
             Next
         End Sub
 
         Friend Overridable Sub ApplyOptions()
         End Sub
 
-        Public Sub PopulateColumns(dataSource As Object)
+        Friend Overridable Function IsColumnShown(column As GridColumn) As Boolean
+            Return True
+        End Function
+
+        Friend Sub PopulateColumns(dataSource As Object)
             mSyncing += 1
             Try
                 Dim i As Integer = 0
                 For Each pd As PropertyDescriptor In ListBindingHelper.GetListItemProperties(dataSource)
                     Dim c As New GridColumn With {.FieldName = pd.Name, .Caption = pd.DisplayName, .ColumnType = pd.PropertyType}
+                    c.mVisibleIndex = i
                     Columns.Add(c)
-                    c.VisibleIndex = i
                     i += 1
                 Next
             Finally
@@ -199,7 +212,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         Friend Overrides Sub BeforeBind(dataSource As Object)
-            If Columns.Count = 0 AndAlso dataSource IsNot Nothing Then PopulateColumns(dataSource)
+            If dataSource Is Nothing Then Return
+            If Columns.Count = 0 Then PopulateColumns(dataSource)
             For Each pd As PropertyDescriptor In ListBindingHelper.GetListItemProperties(dataSource)
                 Dim c As GridColumn = Columns(pd.Name)
                 If c IsNot Nothing Then c.ColumnType = pd.PropertyType
@@ -229,9 +243,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
             Set(value As Integer)
                 If Not IsShown OrElse value < 0 OrElse value >= RowCount Then Return
-                Dim col As DataGridViewColumn = GridControl.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+                Dim col As GridColumn = VisibleColumns.FirstOrDefault(Function(c) c.GridCol IsNot Nothing)
                 If col Is Nothing Then Return
-                GridControl.CurrentCell = GridControl.Rows(value).Cells(col.Index)
+                GridControl.CurrentCell = GridControl.Rows(value).Cells(col.GridCol.Index)
                 GridControl.ClearSelection()
                 GridControl.Rows(value).Selected = True
                 OnGridCurrentCellChanged()
@@ -254,7 +268,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return Columns.FirstOrDefault(Function(c) c.GridCol Is dc)
         End Function
 
-        Public Function GetRow(rowHandle As Integer) As Object
+        Friend Function GetRow(rowHandle As Integer) As Object
             If Not IsShown OrElse rowHandle < 0 OrElse rowHandle >= RowCount Then Return Nothing
             Return GridControl.Rows(rowHandle).DataBoundItem
         End Function
@@ -400,11 +414,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             XlsExport.Write(filePath, cols.Select(Function(c) c.GetCaption()).ToList(), rows)
         End Sub
 
-        Public Sub ExportToXlsx(filePath As String)
-            ExportToXls(filePath)
-        End Sub
-
         Friend Overrides Sub OnGridCurrentCellChanged()
+            If mRebuilding Then Return
             Dim h As Integer = FocusedRowHandle
             If h = mPrevFocused Then Return
             Dim prev As Integer = mPrevFocused

@@ -66,9 +66,11 @@ Namespace DevExpress.XtraRichEdit.UI
         End Sub
 
         Sub SetText(ByVal c As RichEditControl, ByVal change As Func(Of String, String))
-            Dim start = c.SelectionStart, text = change(c.SelectedText)
+            Dim start = c.SelectionStart, text = change(c.SelectedText), font = c.SelectionFont, color = c.SelectionColor
             c.SelectedText = text
             c.Select(start, text.Length)
+            If font IsNot Nothing Then c.SelectionFont = font
+            c.SelectionColor = color
         End Sub
 
         Function PickColor() As Color?

@@ -84,8 +84,8 @@ Namespace DevExpress.Pdf
 
         Public Sub DrawString(ByVal text As String, ByVal font As Font, ByVal brush As Brush, ByVal x As Single, ByVal y As Single)
             Dim color = If(TryCast(brush, SolidBrush)?.Color, System.Drawing.Color.Black)
-            Dim xfont = Office.PdfText.NewFont(font.Size, font.Name)
-            mOps.Add(Sub(g) g.DrawString(text, xfont, New XSolidBrush(XColor.FromArgb(color.A, color.R, color.G, color.B)), x, y + xfont.Height, XStringFormats.Default))
+            Dim size As Double = font.Size
+            mOps.Add(Sub(g) Office.PdfText.DrawText(g, text, size, New XSolidBrush(XColor.FromArgb(color.A, color.R, color.G, color.B)), x, y + size))
         End Sub
 
         Public Sub AddToPageForeground(ByVal page As PdfPage, ByVal dpiX As Single, ByVal dpiY As Single)
@@ -130,17 +130,15 @@ Namespace DevExpress.XtraPdfViewer
         End Sub
 
         Public Property ShowPrintStatusDialog As Boolean = True
-        Public ReadOnly Property DocumentFilePath As String = ""
-        Public ReadOnly Property PageCount As Integer
 
         Public Sub LoadDocument(ByVal fileName As String)
             Dim bytes = File.ReadAllBytes(fileName)
+            Dim pages As Integer
             Using ms As New MemoryStream(bytes), doc = PdfReader.Open(ms, PdfDocumentOpenMode.Import)
-                _PageCount = doc.PageCount
+                pages = doc.PageCount
             End Using
             mBytes = bytes
-            _DocumentFilePath = fileName
-            mInfo.Text = Path.GetFileName(fileName) & vbLf & PageCount & " page(s)"
+            mInfo.Text = Path.GetFileName(fileName) & vbLf & pages & " page(s)"
             RaiseEvent DocumentChanged(Me, New PdfDocumentChangedEventArgs(fileName))
         End Sub
 

@@ -1,6 +1,7 @@
 ' Stand-in helper for the DevExpress Office exporters (DevExpress WinForms suite, not served): lays text and
 ' table rows out on A4 pages and writes them as PDF through PDFsharp, with fonts read from the system's font files.
 Imports System.IO
+Imports System.Text.RegularExpressions
 Imports PdfSharp.Drawing
 Imports PdfSharp.Fonts
 
@@ -66,10 +67,19 @@ Namespace DevExpress.Office
             End Try
         End Sub
 
-        Public Shared Function NewFont(ByVal size As Double, Optional ByVal family As String = "Sans") As XFont
+        Public Shared Function NewFont(ByVal size As Double, Optional ByVal wide As Boolean = False) As XFont
             UseSystemFonts()
-            Return New XFont(family, size, XFontStyleEx.Regular)
+            Return New XFont(If(wide, "wide", "latin"), size, XFontStyleEx.Regular)
         End Function
+
+        ' Draws text in runs: wide (CJK) characters with the wide font, the rest with the Latin one.
+        Public Shared Sub DrawText(ByVal g As XGraphics, ByVal text As String, ByVal size As Double, ByVal brush As XBrush, ByVal x As Double, ByVal y As Double)
+            For Each run As Match In Regex.Matches(text, "[\u2E80-\uFFEF]+|[^\u2E80-\uFFEF]+")
+                Dim font = NewFont(size, AscW(run.Value(0)) >= &H2E80)
+                g.DrawString(run.Value, font, brush, x, y, XStringFormats.Default)
+                x += g.MeasureString(run.Value, font).Width
+            Next
+        End Sub
 
         Public Shared Sub Preview(ByVal lines As List(Of PdfLine), ByVal font As Font)
             Using doc As New Printing.PrintDocument(), dlg As New PrintPreviewDialog
@@ -89,7 +99,6 @@ Namespace DevExpress.Office
 
         Public Shared Sub Write(ByVal fileName As String, ByVal lines As List(Of PdfLine))
             Using doc As New PdfSharp.Pdf.PdfDocument()
-                Dim font = NewFont(10)
                 Dim gfx As XGraphics = Nothing
                 Dim n = 0
                 Const lineHeight As Double = 14.5, left As Double = 50, top As Double = 50, full As Double = 495
@@ -107,7 +116,7 @@ Namespace DevExpress.Office
                             gfx.DrawRectangle(XPens.Gray, left + c * w, y, w, lineHeight)
                             cellText = Wrap(cellText, CInt(Width / line.Cells.Length) - 1)(0).Value
                         End If
-                        gfx.DrawString(cellText, font, XBrushes.Black, left + c * w + 2, y + 11)
+                        DrawText(gfx, cellText, 10, XBrushes.Black, left + c * w + 2, y + 11)
                     Next
                     n += 1
                 Next
@@ -117,21 +126,26 @@ Namespace DevExpress.Office
         End Sub
     End Class
 
-    ' Every family is drawn with one font file found on the system (one with CJK glyphs first).
+    ' Two faces from the system's font files: one with CJK glyphs ("wide") and one with Latin ones.
     Friend Class FileFontResolver
         Implements IFontResolver
 
-        Private Shared ReadOnly Candidates As String() = {
+        Private Shared ReadOnly Wide As String() = {
             "/usr/share/fonts/truetype/droid/DroidSansFallbackFull.ttf",
+            "/usr/share/fonts/truetype/wqy/wqy-microhei.ttc",
+            Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\simhei.ttf"}
+
+        Private Shared ReadOnly Latin As String() = {
             "/usr/share/fonts/truetype/dejavu/DejaVuSans.ttf",
+            "/usr/share/fonts/truetype/liberation/LiberationSans-Regular.ttf",
             Environment.GetFolderPath(Environment.SpecialFolder.Fonts) & "\arial.ttf"}
 
         Public Function ResolveTypeface(familyName As String, bold As Boolean, italic As Boolean) As FontResolverInfo Implements IFontResolver.ResolveTypeface
-            Return New FontResolverInfo("face")
+            Return New FontResolverInfo(If(familyName = "wide", "wide", "latin"))
         End Function
 
         Public Function GetFont(faceName As String) As Byte() Implements IFontResolver.GetFont
-            For Each f In Candidates
+            For Each f In If(faceName = "wide", Wide, Latin).Concat(Latin)
                 If File.Exists(f) Then Return File.ReadAllBytes(f)
             Next
             Dim any = Directory.GetFiles("/usr/share/fonts", "*.ttf", SearchOption.AllDirectories).FirstOrDefault()

@@ -140,12 +140,37 @@ Namespace DevExpress.XtraRichEdit
 
         Public Property RtfText As String
             Get
-                Return Rtf
+                If Type.GetType("Mono.Runtime") Is Nothing Then Return Rtf
+                Return Regex.Replace(Rtf, "\\'([0-9A-Fa-f]{4})", Function(m)
+                                                                   Dim c = Convert.ToInt32(m.Groups(1).Value, 16)
+                                                                   Return If(c >= &H2E80 AndAlso c < &HFFF0 AndAlso Not (c >= &HA000 AndAlso c < &HAC00) AndAlso Not (c >= &HD800 AndAlso c < &HFF00), "\u" & CShort(If(c > 32767, c - 65536, c)) & "?", m.Value)
+                                                               End Function)
             End Get
             Set(value As String)
-                Rtf = value
+                SetRtf(value)
             End Set
         End Property
+
+        ' Mono's RichTextBox writes a closing \par that it reads back as one more line end.
+        ' It also reads no double-byte code page (e.g. Chinese RTF from Word): such bytes become \u escapes first.
+        Private Sub SetRtf(ByVal value As String)
+            Dim cp = Regex.Match(value, "\\ansicpg(\d+)")
+            If cp.Success AndAlso {"932", "936", "949", "950"}.Contains(cp.Groups(1).Value) AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+                Dim enc = System.Text.Encoding.GetEncoding(CInt(cp.Groups(1).Value))
+                value = Regex.Replace(value, "(\\'[0-9A-Fa-f]{2})+", Function(m)
+                                                                         Dim bytes = m.Value.Split({"\'"}, StringSplitOptions.RemoveEmptyEntries).Select(Function(h) Convert.ToByte(h, 16)).ToArray()
+                                                                         Return String.Concat(enc.GetString(bytes).Select(Function(ch) "\u" & CShort(If(AscW(ch) > 32767, AscW(ch) - 65536, AscW(ch))) & "?"))
+                                                                     End Function)
+            End If
+            Rtf = value
+            If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Text.EndsWith(vbLf) Then
+                [Select](TextLength - 1, 1)
+                Dim keep = [ReadOnly]
+                [ReadOnly] = False
+                SelectedText = ""
+                [ReadOnly] = keep
+            End If
+        End Sub
 
         ' HTML in is kept as given while the text is unchanged; otherwise HTML is made from the text.
         Public Property HtmlText As String
@@ -180,16 +205,16 @@ Namespace DevExpress.XtraRichEdit
 
         Public Overridable Sub LoadDocument(ByVal fileName As String)
             Select Case Path.GetExtension(fileName).ToLowerInvariant()
-                Case ".docx"
+                Case ".docx", ".snx"
                     Text = DocxText.Read(fileName)
                 Case ".htm", ".html"
                     HtmlText = File.ReadAllText(fileName)
                 Case ".rtf", ".doc"
-                    Dim raw = File.ReadAllText(fileName, System.Text.Encoding.Default)
+                    Dim bytes = File.ReadAllBytes(fileName)
+                    If bytes.Length > 1 AndAlso bytes(0) = &HD0 AndAlso bytes(1) = &HCF Then Throw New NotSupportedException("Word 97-2003 binary (.doc) cannot be read: " & fileName)
+                    Dim raw = System.Text.Encoding.Default.GetString(bytes).TrimStart(ChrW(&HFEFF))
                     If raw.StartsWith("{\rtf") Then
-                        Rtf = raw
-                    ElseIf fileName.ToLowerInvariant().EndsWith(".doc") AndAlso raw.StartsWith(ChrW(&HD0) & ChrW(&HCF)) Then
-                        Throw New NotSupportedException("Word 97-2003 binary (.doc) cannot be read: " & fileName)
+                        SetRtf(raw)
                     Else
                         Text = raw
                     End If
@@ -203,7 +228,7 @@ Namespace DevExpress.XtraRichEdit
         Public Sub SaveDocument(ByVal fileName As String)
             Dim fmt = Options.DocumentSaveOptions.DefaultFormat
             Select Case Path.GetExtension(fileName).ToLowerInvariant()
-                Case ".docx" : fmt = DocumentFormat.OpenXml
+                Case ".docx", ".snx" : fmt = DocumentFormat.OpenXml
                 Case ".htm", ".html" : fmt = DocumentFormat.Html
                 Case ".txt", ".xml" : fmt = DocumentFormat.PlainText
                 Case ".rtf", ".doc" : fmt = DocumentFormat.Rtf
@@ -221,7 +246,7 @@ Namespace DevExpress.XtraRichEdit
                 Case DocumentFormat.PlainText
                     File.WriteAllText(fileName, Text)
                 Case Else
-                    File.WriteAllText(fileName, Rtf, System.Text.Encoding.Default)
+                    File.WriteAllText(fileName, RtfText, New System.Text.UTF8Encoding(False))
             End Select
             Options.DocumentSaveOptions.CurrentFileName = fileName
         End Sub
@@ -308,10 +333,22 @@ Namespace DevExpress.XtraRichEdit
 
     Friend Class DocxText
         Public Shared Function Read(ByVal fileName As String) As String
-            Using doc = Global.DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(fileName, False)
-                Dim body = doc.MainDocumentPart.Document.Body
-                Return String.Join(vbLf, body.Descendants(Of Global.DocumentFormat.OpenXml.Wordprocessing.Paragraph)().Select(Function(p) p.InnerText))
-            End Using
+            Try
+                Using doc = Global.DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(fileName, False)
+                    Dim body = doc.MainDocumentPart.Document.Body
+                    Return String.Join(vbLf, body.Descendants(Of Global.DocumentFormat.OpenXml.Wordprocessing.Paragraph)().Select(Function(p) String.Concat(p.Descendants(Of Global.DocumentFormat.OpenXml.Wordprocessing.Text)().Select(Function(t) t.Text))))
+                End Using
+            Catch ex As Global.DocumentFormat.OpenXml.Packaging.OpenXmlPackageException
+                ' A package of another main part type (e.g. a report template): the paragraphs of its document.xml.
+                Using pkg = IO.Packaging.Package.Open(fileName, FileMode.Open, FileAccess.Read)
+                    Dim part = pkg.GetParts().FirstOrDefault(Function(p) p.Uri.OriginalString.EndsWith("/document.xml"))
+                    If part Is Nothing Then Throw
+                    Dim w As XNamespace = "http://schemas.openxmlformats.org/wordprocessingml/2006/main"
+                    Using st = part.GetStream(FileMode.Open, FileAccess.Read)
+                        Return String.Join(vbLf, XDocument.Load(st).Descendants(w + "p").Select(Function(p) String.Concat(p.Descendants(w + "t").Select(Function(t) t.Value))))
+                    End Using
+                End Using
+            End Try
         End Function
 
         Public Shared Sub Write(ByVal fileName As String, ByVal text As String)

@@ -231,12 +231,16 @@ Namespace DevExpress.XtraSpreadsheet
             End Get
         End Property
 
+        ' Through a stream, as ClosedXML takes no '.xls' name though the workbook inside is OOXML; the workbook
+        ' keeps reading its stream until saved.
         Public Sub LoadDocument(ByVal fileName As String)
-            ShowSheet(New Spreadsheet.Workbook(New XLWorkbook(fileName)))
+            ShowSheet(New Spreadsheet.Workbook(New XLWorkbook(New MemoryStream(File.ReadAllBytes(fileName)))))
         End Sub
 
         Public Sub SaveDocument(ByVal fileName As String)
-            mBook.Book.SaveAs(fileName)
+            Dim ms As New MemoryStream
+            mBook.Book.SaveAs(ms)
+            File.WriteAllBytes(fileName, ms.ToArray())
         End Sub
 
         Public Sub SaveDocumentAs()
@@ -259,7 +263,7 @@ Namespace DevExpress.XtraSpreadsheet
             Dim lines As New List(Of Office.PdfLine)
             If used Is Nothing Then Return lines
             For Each row In used.Rows()
-                lines.Add(New Office.PdfLine(True, row.Cells(False).Select(Function(c) c.GetFormattedString()).ToArray()))
+                lines.Add(New Office.PdfLine(True, row.Cells().Select(Function(c) c.GetFormattedString()).ToArray()))
             Next
             Return lines
         End Function
