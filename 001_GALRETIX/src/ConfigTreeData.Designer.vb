@@ -25,6 +25,7 @@ Partial Class ConfigTreeData
         Me.SimpleButton2 = New DevExpress.XtraEditors.SimpleButton()
         Me.SimpleButton3 = New DevExpress.XtraEditors.SimpleButton()
         Me.SimpleButton4 = New DevExpress.XtraEditors.SimpleButton()
+        CType(Me.DataGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'DataGrid1
@@ -85,6 +86,7 @@ Partial Class ConfigTreeData
         Me.Controls.Add(Me.DataGrid1)
         Me.Controls.Add(Me.PanelControl1)
         Me.Name = "ConfigTreeData"
+        CType(Me.DataGrid1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -29,6 +29,8 @@ Partial Class DataTileView
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        CType(Me.gridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.barManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'gridControl1
@@ -120,6 +122,8 @@ Partial Class DataTileView
         Me.Controls.Add(Me.barDockControlLeft)
         Me.Controls.Add(Me.barDockControlRight)
         Me.Name = "DataTileView"
+        CType(Me.gridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.barManager1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

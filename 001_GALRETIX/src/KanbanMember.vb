@@ -22,8 +22,8 @@ Public Class KanbanMember
                 Me.SimpleButton4.Tag = ""
                 Dim rowIndex As List(Of Integer) = win.dataview1.GetSelectedRows().ToList
 
-                Dim values As List(Of String) = (From p In rowIndex Select win.dataview1.GetRowCellValue(p, "用户姓名").ToString).Distinct.ToList
-                Dim ids As List(Of String) = (From p In rowIndex Select win.dataview1.GetRowCellValue(p, "USER_ID").ToString).Distinct.ToList
+                Dim values As List(Of String) = (From p In rowIndex Select s = win.dataview1.GetRowCellValue(p, "用户姓名").ToString).Distinct.ToList
+                Dim ids As List(Of String) = (From p In rowIndex Select s = win.dataview1.GetRowCellValue(p, "USER_ID").ToString).Distinct.ToList
 
                 Dim dt As New DataTable
                 ' The list's Tag holds the DataTable between clicks, so new picks are added to

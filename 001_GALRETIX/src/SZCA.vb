@@ -80,7 +80,7 @@ Public Class SZCA
         Try
             Dim sXml As String = ""
             If sData = "" Then
-                Dim wcf As New WindowsServiceWebDefaultHotCity.WebServiceAgent("http://202.103.144.100:686/signsup/service/supCertDownManage")
+                Dim wcf As New WindowsServiceWebDefaultHotCity.WebServiceAgent(My.Settings.SZCAService)
                 Dim arg(0) As String
                 arg(0) = sInfo
                 sXml = wcf.Invoke("supApplyAppDownCertinfo", arg).ToString()

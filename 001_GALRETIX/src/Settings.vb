@@ -14,6 +14,15 @@ Partial Friend NotInheritable Class Settings
         End Get
     End Property
 
+    ''' <summary>Address of the CA certificate service that SZCA asks for certificates; App.config points it at this machine.</summary>
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+     Global.System.Configuration.DefaultSettingValueAttribute("http://202.103.144.100:686/signsup/service/supCertDownManage")>
+    Public ReadOnly Property SZCAService() As String
+        Get
+            Return CType(Me("SZCAService"), String)
+        End Get
+    End Property
+
     ''' <summary>Address of the cloud data service that frmMain_Load selects; App.config points it at this machine.</summary>
     <Global.System.Configuration.ApplicationScopedSettingAttribute(),
      Global.System.Configuration.DefaultSettingValueAttribute("http://203.0.113.10:8082/")>

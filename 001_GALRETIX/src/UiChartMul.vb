@@ -120,7 +120,7 @@ Public Class UiChartMul
                         ' the filter, so the filter lands before ORDER BY. For example, "select *
                         ' from t order by a" with filter " and x='1'" becomes "select * from t
                         ' where 1=1  and x='1' order by a".
-                        If strSourceSql.IndexOf("order") > -1 Then strLast = Right(strSourceSql, strSourceSql.Length - strSourceSql.IndexOf("order"))
+                        If strSourceSql.IndexOf("order") > -1 Then strLast = Strings.Right(strSourceSql, strSourceSql.Length - strSourceSql.IndexOf("order"))
 
                         ' When a WHERE is already present, the filter is appended as is, so mQuery
                         ' is expected to begin with "and".

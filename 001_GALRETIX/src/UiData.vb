@@ -73,7 +73,7 @@ Public Class UiData
                         If ssql.IndexOf("exec ") = -1 Then
                             Dim sWhere As String = ""
                             If ssql.IndexOf("order") > -1 Then
-                                sWhere = Right(ssql, ssql.Length - ssql.IndexOf("order"))
+                                sWhere = Strings.Right(ssql, ssql.Length - ssql.IndexOf("order"))
                             End If
                             If ssql.IndexOf("where") > -1 Then
                                 ssql = Replace(ssql, sWhere, "") & sQuery & " " & sWhere

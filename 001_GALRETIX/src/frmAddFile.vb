@@ -191,8 +191,8 @@ Public Class frmAddFile
                 frm.ShowDialog()
                 If frm.mBooOK = True Then
                     Dim rowIndices As List(Of Integer) = frm.dataview1.GetSelectedRows.ToList
-                    Dim tmpName As List(Of String) = (From aData As Integer In rowIndices Select frm.dataview1.GetRowCellValue(aData, "用户姓名").ToString).Distinct.ToList
-                    Dim tmpID As List(Of String) = (From aData As Integer In rowIndices Select frm.dataview1.GetRowCellValue(aData, "USER_ID").ToString).Distinct.ToList
+                    Dim tmpName As List(Of String) = (From aData As Integer In rowIndices Select s = frm.dataview1.GetRowCellValue(aData, "用户姓名").ToString).Distinct.ToList
+                    Dim tmpID As List(Of String) = (From aData As Integer In rowIndices Select s = frm.dataview1.GetRowCellValue(aData, "USER_ID").ToString).Distinct.ToList
                     Dim myDT As New DataTable
                     ' New picks are appended to the table already in Tag, and Tag and DataSource
                     ' share that table.

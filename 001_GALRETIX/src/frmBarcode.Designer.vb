@@ -25,6 +25,7 @@ Partial Class frmBarcode
         Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
         Me.TextEdit1 = New DevExpress.XtraEditors.TextEdit()
         Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'GridControl1
@@ -85,6 +86,7 @@ Partial Class frmBarcode
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Name = "frmBarcode"
         Me.Text = "扫描条码"
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -26,6 +26,7 @@ Partial Class frmBigData
         Me.SimpleButton1 = New DevExpress.XtraEditors.SimpleButton()
         Me.SimpleButton2 = New DevExpress.XtraEditors.SimpleButton()
         Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'GridControl1
@@ -98,6 +99,7 @@ Partial Class frmBigData
         Me.Controls.Add(Me.PanelControl1)
         Me.Name = "frmBigData"
         Me.Text = "frmBigData"
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -33,6 +33,10 @@ Partial Class frmDoc
         Me.DocRemind1 = New GALRETIX.DocRemind()
         Me.NavigationPage4 = New DevExpress.XtraBars.Navigation.NavigationPage()
         Me.DocAudit1 = New GALRETIX.DocAudit()
+        Me.NavigationPage5 = New DevExpress.XtraBars.Navigation.NavigationPage()
+        Me.DocSafe1 = New GALRETIX.DocSafe()
+        Me.NavigationPage6 = New DevExpress.XtraBars.Navigation.NavigationPage()
+        Me.SaveEvi1 = New GALRETIX.SaveEvi()
         Me.CaSign1 = New GALRETIX.CASign()
         Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
         Me.TextEditName = New DevExpress.XtraEditors.TextEdit()
@@ -47,6 +51,8 @@ Partial Class frmDoc
         Me.NavigationPage2.SuspendLayout()
         Me.NavigationPage3.SuspendLayout()
         Me.NavigationPage4.SuspendLayout()
+        Me.NavigationPage5.SuspendLayout()
+        Me.NavigationPage6.SuspendLayout()
         CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelControl1.SuspendLayout()
         CType(Me.TextEditName.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -110,10 +116,12 @@ Partial Class frmDoc
         Me.NavigationPane1.Controls.Add(Me.NavigationPage2)
         Me.NavigationPane1.Controls.Add(Me.NavigationPage3)
         Me.NavigationPane1.Controls.Add(Me.NavigationPage4)
+        Me.NavigationPane1.Controls.Add(Me.NavigationPage5)
+        Me.NavigationPane1.Controls.Add(Me.NavigationPage6)
         Me.NavigationPane1.Dock = System.Windows.Forms.DockStyle.Right
         Me.NavigationPane1.Location = New System.Drawing.Point(914, 0)
         Me.NavigationPane1.Name = "NavigationPane1"
-        Me.NavigationPane1.Pages.AddRange(New DevExpress.XtraBars.Navigation.NavigationPageBase() {Me.NavigationPage1, Me.NavigationPage2, Me.NavigationPage3, Me.NavigationPage4})
+        Me.NavigationPane1.Pages.AddRange(New DevExpress.XtraBars.Navigation.NavigationPageBase() {Me.NavigationPage1, Me.NavigationPage2, Me.NavigationPage3, Me.NavigationPage4, Me.NavigationPage5, Me.NavigationPage6})
         Me.NavigationPane1.RegularSize = New System.Drawing.Size(350, 645)
         Me.NavigationPane1.SelectedPage = Me.NavigationPage1
         Me.NavigationPane1.Size = New System.Drawing.Size(350, 645)
@@ -179,6 +187,36 @@ Partial Class frmDoc
         Me.DocAudit1.Name = "DocAudit1"
         Me.DocAudit1.Size = New System.Drawing.Size(290, 645)
         Me.DocAudit1.TabIndex = 0
+        '
+        'NavigationPage5
+        '
+        Me.NavigationPage5.Caption = "安全"
+        Me.NavigationPage5.Controls.Add(Me.DocSafe1)
+        Me.NavigationPage5.Name = "NavigationPage5"
+        Me.NavigationPage5.Size = New System.Drawing.Size(290, 645)
+        '
+        'DocSafe1
+        '
+        Me.DocSafe1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DocSafe1.Location = New System.Drawing.Point(0, 0)
+        Me.DocSafe1.Name = "DocSafe1"
+        Me.DocSafe1.Size = New System.Drawing.Size(290, 645)
+        Me.DocSafe1.TabIndex = 0
+        '
+        'NavigationPage6
+        '
+        Me.NavigationPage6.Caption = "存证"
+        Me.NavigationPage6.Controls.Add(Me.SaveEvi1)
+        Me.NavigationPage6.Name = "NavigationPage6"
+        Me.NavigationPage6.Size = New System.Drawing.Size(290, 645)
+        '
+        'SaveEvi1
+        '
+        Me.SaveEvi1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SaveEvi1.Location = New System.Drawing.Point(0, 0)
+        Me.SaveEvi1.Name = "SaveEvi1"
+        Me.SaveEvi1.Size = New System.Drawing.Size(290, 645)
+        Me.SaveEvi1.TabIndex = 0
         '
         'CaSign1
         '
@@ -246,6 +284,8 @@ Partial Class frmDoc
         Me.NavigationPage2.ResumeLayout(False)
         Me.NavigationPage3.ResumeLayout(False)
         Me.NavigationPage4.ResumeLayout(False)
+        Me.NavigationPage5.ResumeLayout(False)
+        Me.NavigationPage6.ResumeLayout(False)
         CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelControl1.ResumeLayout(False)
         CType(Me.TextEditName.Properties, System.ComponentModel.ISupportInitialize).EndInit()
@@ -267,6 +307,10 @@ Partial Class frmDoc
     Friend WithEvents DocRemind1 As GALRETIX.DocRemind
     Friend WithEvents NavigationPage4 As DevExpress.XtraBars.Navigation.NavigationPage
     Friend WithEvents DocAudit1 As GALRETIX.DocAudit
+    Friend WithEvents NavigationPage5 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents DocSafe1 As GALRETIX.DocSafe
+    Friend WithEvents NavigationPage6 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents SaveEvi1 As GALRETIX.SaveEvi
     Friend WithEvents CaSign1 As GALRETIX.CASign
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents TextEditName As DevExpress.XtraEditors.TextEdit

@@ -32,6 +32,10 @@ Public Class frmDoc
         DocRemind1.mDocRemind = DocRemind1
         MailDoc1.mfrmDoc = Me
         MailDoc1.mMailDoc = MailDoc1
+        DocSafe1.mfrmDoc = Me
+        DocSafe1.mDocSafe = DocSafe1
+        SaveEvi1.mfrmDoc = Me
+        SaveEvi1.mSaveEvi = SaveEvi1
         MailContent1.mMailContent = MailContent1
         DocEdit1.SnapControl1.Tag = ""
         SimpleButton1.Tag = ""
@@ -109,6 +113,8 @@ Public Class frmDoc
             DocAudit1.getData_01()
             DocRemind1.getData_01()
             MailDoc1.getData_01()
+            DocSafe1.getData_01()
+            SaveEvi1.getData_01()
             If ds.Tables(1).Rows.Count > 0 Then
                 mRemoteFile = ds.Tables(1).Rows(0)("CTF_URL").ToString
                 Dim sFile As String = G_PathUserDocument & "Temp\" & mRemoteFile

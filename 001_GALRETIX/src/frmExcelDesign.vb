@@ -17,6 +17,10 @@ Public Class frmExcelDesign
 
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
         Try
+            If mFile = "" Then
+                SpreadsheetControl1.SaveDocumentAs()
+                Exit Sub
+            End If
             SpreadsheetControl1.SaveDocument(mFile)
             DevExpress.XtraEditors.XtraMessageBox.Show("保存成功！", "系统提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception

@@ -1182,10 +1182,10 @@ Public Class frmForm
         If mDlg_Data.mBooOK Then
             Dim mKList As List(Of Integer) = mDlg_Data.dataview1.GetSelectedRows().ToList
             Dim mU As List(Of String) = (From x As Integer In mKList _
-                       Select mDlg_Data.dataview1.GetRowCellValue(x, "用户姓名").ToString).Distinct.ToList
+                       Select s = mDlg_Data.dataview1.GetRowCellValue(x, "用户姓名").ToString).Distinct.ToList
 
             Dim mU_ID As List(Of String) = (From x As Integer In mKList _
-                        Select mDlg_Data.dataview1.GetRowCellValue(x, "USER_ID").ToString).Distinct.ToList
+                        Select s = mDlg_Data.dataview1.GetRowCellValue(x, "USER_ID").ToString).Distinct.ToList
 
             If mU.LongCount > 0 Then
                 Dim sU As String = ""

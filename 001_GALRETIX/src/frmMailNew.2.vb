@@ -163,11 +163,11 @@ Partial Public Class frmMailNew
             Dim sDocName As String = mfrmDoc.TextEditName.Text.Trim()
 
             ' The name is cut at the first ".", so "a.b.docx" becomes "a".
-            If sDocName.IndexOf(".") > -1 Then sDocName = Left(sDocName, sDocName.IndexOf("."))
+            If sDocName.IndexOf(".") > -1 Then sDocName = Strings.Left(sDocName, sDocName.IndexOf("."))
             Dim sDocNamePdf As String = sPath & sDocName & ".pdf" '原始文档转为pdf
             ' Tag holds the document path. Its last four characters, lowercased, select the
             ' exporter. An unlisted extension exports nothing.
-            Dim sType As String = Right(mfrmDoc.DocEdit1.SnapControl1.Tag.ToString(), 4).ToLower()
+            Dim sType As String = Strings.Right(mfrmDoc.DocEdit1.SnapControl1.Tag.ToString(), 4).ToLower()
             If sType = ".doc" OrElse sType = "docx" Then
                 mfrmDoc.DocEdit1.SnapControl1.ExportToPdf(sDocNamePdf)
             ElseIf sType = "xlsx" OrElse sType = ".xls" Then

@@ -25,7 +25,6 @@ Partial Class frmMainExcel
         Me.SpreadsheetControl1 = New DevExpress.XtraSpreadsheet.SpreadsheetControl()
         Me.SplitterControl1 = New DevExpress.XtraEditors.SplitterControl()
         Me.XtraTabControl1 = New DevExpress.XtraTab.XtraTabControl()
-        Me.XtraTabPageTask = New DevExpress.XtraTab.XtraTabPage()
         Me.GridControlTask = New DevExpress.XtraGrid.GridControl()
         Me.GridViewTask = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.BarManager1 = New DevExpress.XtraBars.BarManager(Me.components)
@@ -44,6 +43,8 @@ Partial Class frmMainExcel
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        CType(Me.GridControlTask, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'progressPanelMain
@@ -87,23 +88,15 @@ Partial Class frmMainExcel
         Me.XtraTabControl1.Size = New System.Drawing.Size(360, 670)
         Me.XtraTabControl1.TabIndex = 1
         Me.XtraTabControl1.Visible = False
-        Me.XtraTabControl1.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.XtraTabPageTask})
         Me.XtraTabControl1.Name = "XtraTabControl1"
-        '
-        'XtraTabPageTask
-        '
-        Me.XtraTabPageTask.Name = "XtraTabPageTask"
-        Me.XtraTabPageTask.Text = " 审批记录 "
-        Me.XtraTabPageTask.PageVisible = False
-        Me.XtraTabPageTask.Controls.Add(Me.GridControlTask)
         '
         'GridControlTask
         '
         Me.GridControlTask.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GridControlTask.Name = "GridControlTask"
         Me.GridControlTask.MainView = Me.GridViewTask
         Me.GridControlTask.TabIndex = 0
         Me.GridControlTask.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridViewTask})
-        Me.GridControlTask.Name = "GridControlTask"
         '
         'GridViewTask
         '
@@ -249,6 +242,8 @@ Partial Class frmMainExcel
         Me.Controls.Add(Me.barDockControlRight)
         Me.Name = "frmMainExcel"
         Me.Text = "frmMainExcel"
+        CType(Me.GridControlTask, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -259,7 +254,6 @@ Partial Class frmMainExcel
     Friend WithEvents SpreadsheetControl1 As DevExpress.XtraSpreadsheet.SpreadsheetControl
     Friend WithEvents SplitterControl1 As DevExpress.XtraEditors.SplitterControl
     Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
-    Friend WithEvents XtraTabPageTask As DevExpress.XtraTab.XtraTabPage
     Friend WithEvents GridControlTask As DevExpress.XtraGrid.GridControl
     Friend WithEvents GridViewTask As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager

@@ -24,7 +24,8 @@ Public Class frmMainExcel
 
     ''' <summary>
     ''' Configuration of the page as showData_01 receives it: 0 TNB_SQL, 1 TNB_EXCEL_DATA,
-    ''' 2 TNB_EXCEL_CHOOSE, 3 TNB_EXCEL_LOCK, 4 TNB_EXCEL_PART, 5 TNB_UI_CONFIG, 6 TNB_BUTTON.
+    ''' 2 TNB_EXCEL_CHOOSE, 3 TNB_EXCEL_LOCK, 4 TNB_EXCEL_PART, 5 TNB_UI_CONFIG, 6 TNB_BUTTON,
+    ''' 7 TNB_UI (the page's workflow UI_WFID).
     ''' </summary>
     Dim mDsConfig As DataSet = Nothing
     Dim mStartTime As DateTime = Now
@@ -66,14 +67,16 @@ Public Class frmMainExcel
             "SELECT * FROM TNB_EXCEL_LOCK where EL_UIID='" & sUIID & "' order by EL_INDEX" & "|" &
             "SELECT * FROM TNB_EXCEL_PART where EP_UIID='" & sUIID & "' order by EP_INDEX" & "|" &
             "SELECT * FROM TNB_UI_CONFIG where UC_UIID='" & sUIID & "'" & "|" &
-            "select * from TNB_BUTTON where EBT_UIID='" & sUIID & "' and EBT_ACTIVE='Y' order by EBT_INDEX"
-        Dim dbd As New DatabaseBackDo With {.mType = "mul_sql_frmMainExcel_01", .mForm = Me, .mSql = sql, .mTable = "0|1|2|3|4|5|6"}
+            "select * from TNB_BUTTON where EBT_UIID='" & sUIID & "' and EBT_ACTIVE='Y' order by EBT_INDEX" & "|" &
+            "SELECT UI_WFID FROM TNB_UI where UI_ID='" & sUIID & "'"
+        Dim dbd As New DatabaseBackDo With {.mType = "mul_sql_frmMainExcel_01", .mForm = Me, .mSql = sql, .mTable = "0|1|2|3|4|5|6|7"}
         dbd.startRunBGSearch()
     End Sub
 
     Sub showData_01(ByVal ds As DataSet)
         Try
             mDsConfig = ds
+            If ds.Tables(7).Rows.Count > 0 Then mWFID = ds.Tables(7).Rows(0)("UI_WFID").ToString
             '按钮
             Dim i As Integer = 0
             For Each dr As DataRow In ds.Tables(6).Rows
@@ -159,7 +162,12 @@ Public Class frmMainExcel
     Sub showTaskList(ByVal ds As DataSet)
         Try
             GridControlTask.DataSource = ds.Tables(0)
-            XtraTabPageTask.PageVisible = True
+            If GridControlTask.Parent Is Nothing Then
+                Dim page As New XtraTabPage
+                page.Text = " 审批记录 "
+                page.Controls.Add(GridControlTask)
+                XtraTabControl1.TabPages.Add(page)
+            End If
         Catch ex As Exception
             ShowError(ex, "showTaskList", Me, False)
         End Try
@@ -213,6 +221,7 @@ Public Class frmMainExcel
                 Dim sSource As String = getSourceSql(1)
                 If sSource <> "" Then
                     Dim sql As String = "SELECT * FROM (" & sSource & ") T WHERE 1=1 " & getGlobalValue(mButtonQuery, "")
+                    sql = Replace(sql, "$PARM$", mParm.Replace("'", "''"), 1, -1, CompareMethod.Text)
                     Dim dbd As New DatabaseBackDo With {.mType = "single_sql_frmMainExcel_04", .mForm = Me, .mSql = getGlobalValue(sql, "")}
                     dbd.startRunBGSearch()
                     Exit Sub
@@ -335,9 +344,11 @@ Public Class frmMainExcel
     Private Sub SpreadsheetControl1_CellBeginEdit(sender As Object, e As DevExpress.XtraSpreadsheet.SpreadsheetCellCancelEventArgs) Handles SpreadsheetControl1.CellBeginEdit
         Try
             If mDsConfig Is Nothing Then Exit Sub
+            Dim sheet As Worksheet = e.Worksheet
+            Dim c As Cell = e.Cell
             For Each r As DataRow In mDsConfig.Tables(3).Select("EL_LOCK='1'")
-                If r("EL_SHEET").ToString = "" OrElse r("EL_SHEET").ToString = e.Worksheet.Name Then
-                    If inRange(e.Worksheet, r("EL_CELL").ToString, e.Cell) Then
+                If r("EL_SHEET").ToString = "" OrElse r("EL_SHEET").ToString = sheet.Name Then
+                    If inRange(sheet, r("EL_CELL").ToString, c) Then
                         e.Cancel = True
                         Exit Sub
                     End If
@@ -364,6 +375,7 @@ Public Class frmMainExcel
             If mDsConfig Is Nothing Then Exit Sub
             Dim sheet As Worksheet = SpreadsheetControl1.ActiveWorksheet
             Dim c As Cell = sheet.Selection.Item(0, 0)
+            If doPart(sheet, c) Then Exit Sub
             For Each r As DataRow In mDsConfig.Tables(2).Rows
                 If (r("NBC_SHEET").ToString = "" OrElse r("NBC_SHEET").ToString = sheet.Name) AndAlso inRange(sheet, r("NBC_CELL").ToString, c) Then
                     Dim frm As New frmMainData
@@ -397,14 +409,58 @@ Public Class frmMainExcel
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Rows added to each section (TNB_EXCEL_PART, by EP_PART_NAME) since the workbook was opened.
+    ''' </summary>
+    Dim mPartAdded As New Dictionary(Of String, Integer)
+
+    ''' <summary>
+    ''' TNB_EXCEL_PART: double-clicking a section's EP_BUTTON_ADD cell adds a row at the end of its
+    ''' range EP_RANGE, its EP_BUTTON_DEL cell removes the last added row. True when c was such a
+    ''' button.
+    ''' </summary>
+    Private Function doPart(ByVal sheet As Worksheet, ByVal c As Cell) As Boolean
+        For Each r As DataRow In mDsConfig.Tables(4).Rows
+            If r("EP_SHEET").ToString <> "" AndAlso r("EP_SHEET").ToString <> sheet.Name Then Continue For
+            Dim sName As String = r("EP_PART_NAME").ToString
+            If Not mPartAdded.ContainsKey(sName) Then mPartAdded(sName) = 0
+            Dim rng As CellRange = sheet.Range(r("EP_RANGE").ToString)
+            Dim lastRow As Integer = rng.BottomRowIndex + mPartAdded(sName)
+            If isPartButton(sheet, r("EP_BUTTON_ADD").ToString, rng, mPartAdded(sName), c) Then
+                sheet.Rows.Insert(lastRow + 1)
+                mPartAdded(sName) += 1
+                Return True
+            End If
+            If isPartButton(sheet, r("EP_BUTTON_DEL").ToString, rng, mPartAdded(sName), c) Then
+                If mPartAdded(sName) > 0 Then
+                    sheet.Rows.Remove(lastRow)
+                    mPartAdded(sName) -= 1
+                End If
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' A section button below its range moves down with the rows added to the section.
+    ''' </summary>
+    Private Function isPartButton(ByVal sheet As Worksheet, ByVal sButton As String, ByVal rng As CellRange, ByVal nAdded As Integer, ByVal c As Cell) As Boolean
+        If sButton.Trim = "" Then Return False
+        Dim b As Cell = sheet.Range(sButton.Trim).Item(0, 0)
+        Dim nRow As Integer = b.RowIndex
+        If nRow > rng.BottomRowIndex Then nRow += nAdded
+        Return c.RowIndex = nRow AndAlso c.ColumnIndex = b.ColumnIndex
+    End Function
+
     '_______________________________________________________________________________ 按钮
     Private Sub BarButtonItemSave_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemSave.ItemClick
         Try
             If mDsConfig Is Nothing Then Exit Sub
             ' The built-in save is the data step of a button with no SQL and no end action.
-            Dim dt As DataTable = mDsConfig.Tables(6).Clone
-            For Each col As DataColumn In dt.Columns
-                col.DataType = GetType(String)
+            Dim dt As New DataTable
+            For Each sCol As String In New String() {"EBT_SP01", "EBT_FUCTION", "EBT_SP02", "EBT_ENDDO", "EBT_END_UIID", "EBT_END_SELECT", "EBT_END_OPEN", "EBT_END_SIZE"}
+                dt.Columns.Add(sCol, GetType(String))
             Next
             Dim dr As DataRow = dt.NewRow
             For Each col As DataColumn In dt.Columns
@@ -441,7 +497,7 @@ Public Class frmMainExcel
         progressPanelMain.Visible = True
         Application.DoEvents()
         If dr.Item("EBT_SP01").ToString <> "" Then
-            Dim sp_sel As String = dr.Item("EBT_SP01").ToString
+            Dim sp_sel As String = Replace(dr.Item("EBT_SP01").ToString, "$PARM$", mParm.Replace("'", "''"), 1, -1, CompareMethod.Text)
             getGlobalValue(sp_sel, mBIll_ID)
             Dim dbd As New DatabaseBackDo With {.mType = "single_sql_frmMainExcel_05", .mForm = Me, .mSql = sp_sel, .mObject = dr}
             dbd.startRunBGSearch()
@@ -622,7 +678,7 @@ Public Class frmMainExcel
             progressPanelMain.Description = (Now - mStartTime).TotalSeconds.ToString & "秒，开始执行最后存储过程02..."
             Application.DoEvents()
             If drTag.Item("EBT_SP02").ToString <> "" Then
-                Dim sp_sel As String = drTag.Item("EBT_SP02").ToString
+                Dim sp_sel As String = Replace(drTag.Item("EBT_SP02").ToString, "$PARM$", mParm.Replace("'", "''"), 1, -1, CompareMethod.Text)
                 getGlobalValue(sp_sel, mBillSave)
                 Dim dbd As New DatabaseBackDo With {.mType = "single_sql_frmMainExcel_07", .mForm = Me, .mSql = sp_sel, .mObject = drTag}
                 dbd.startRunBGSearch()

@@ -56,6 +56,7 @@ Partial Class frmMainExcelDesign
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'SpreadsheetControl1
@@ -318,6 +319,7 @@ Partial Class frmMainExcelDesign
         Me.Controls.Add(Me.barDockControlRight)
         Me.Name = "frmMainExcelDesign"
         Me.Text = "frmMainExcelDesign"
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

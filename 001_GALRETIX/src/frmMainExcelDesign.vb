@@ -306,6 +306,8 @@ Public Class frmMainExcelDesign
             ExcelChooseData1.TextEditCell.Text = sCell
             ExcelLock1.TextEdit1.Text = sheet.Name
             ExcelLock1.TextEdit2.Text = sCell
+            ExcelPart1.TextEdit5.Text = sheet.Name
+            ExcelPart1.TextEdit2.Text = sCell
         Catch ex As Exception
 
         End Try

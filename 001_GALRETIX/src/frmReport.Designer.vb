@@ -31,6 +31,7 @@ Partial Class frmReport
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'SnapControl1
@@ -133,6 +134,7 @@ Partial Class frmReport
         Me.Controls.Add(Me.barDockControlRight)
         Me.Name = "frmReport"
         Me.Text = "frmReport"
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -27,6 +27,7 @@ Partial Class frmSql
         Me.SimpleButton1 = New DevExpress.XtraEditors.SimpleButton()
         Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'GridControl1
@@ -104,6 +105,7 @@ Partial Class frmSql
         Me.Controls.Add(Me.PanelControl1)
         Me.Name = "frmSql"
         Me.Text = "frmSql"
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

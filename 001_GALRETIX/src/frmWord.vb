@@ -12,7 +12,7 @@ Public Class frmWord
             If mFile <> "" Then
                 ' Case-insensitive, so "A.XML" counts as XML; every other extension goes to
                 ' SnapControl1.
-                Dim LastFour = Right(mFile, 4).ToLower
+                Dim LastFour = Strings.Right(mFile, 4).ToLower
                 If LastFour = ".xml" Then
                     ' ReadAllText still follows a byte-order mark if the file has one.
                     Dim txt = File.ReadAllText(mFile, Encoding.Default)

@@ -727,7 +727,7 @@ Public Class UCnCalendar
                 ' This rewrites every date field of the object, so the getter changes the
                 ' instance's state while it runs. Other code must not read the same instance
                 ' at the same time.
-                SolarInitDate(Year(DateNext), Month(DateNext), Day(DateNext))
+                SolarInitDate(Year(DateNext), Month(DateNext), DateAndTime.Day(DateNext))
 
                 ' mvarLunarYear now holds tomorrow's lunar year, while nYear kept today's.
                 If nYear = (mvarLunarYear - 1) Then
@@ -736,7 +736,7 @@ Public Class UCnCalendar
 
                 ' Restores today's fields from the saved solar date. Without this the object
                 ' would go on describing tomorrow.
-                SolarInitDate(Year(DateTemp), Month(DateTemp), Day(DateTemp))
+                SolarInitDate(Year(DateTemp), Month(DateTemp), DateAndTime.Day(DateTemp))
 
             Else
 
@@ -1023,7 +1023,7 @@ Public Class UCnCalendar
     Public Function IsToday(y As Integer, m As Integer, d As Integer) As Boolean
 
         ' Compares with the local machine's current date.
-        If Year(Today) = y And Month(Today) = m And Day(Today) = d Then
+        If Year(Today) = y And Month(Today) = m And DateAndTime.Day(Today) = d Then
             Return True
         Else
             Return False
@@ -1839,7 +1839,7 @@ Public Class UCnCalendar
 
         mvarSolarYear = Year(mvarDate)
         mvarSolarMonth = Month(mvarDate)
-        mvarSolarDay = Day(mvarDate)
+        mvarSolarDay = DateAndTime.Day(mvarDate)
 
 
     End Sub

@@ -30,5 +30,17 @@ Namespace Spire.Pdf.Graphics
             If Not File.Exists(fileName) Then Throw New FileNotFoundException("Image file not found.", fileName)
             Return New PdfImage(fileName)
         End Function
+
+        ' PDFsharp reads 8-bit PNG, JPEG and BMP; other images (16-bit PNG, GIF…) go through System.Drawing first.
+        Friend Function ToXImage() As PdfSharp.Drawing.XImage
+            Try
+                Return PdfSharp.Drawing.XImage.FromFile(FileName)
+            Catch ex As InvalidOperationException
+                Using bmp As New Bitmap(FileName), ms As New MemoryStream
+                    bmp.Save(ms, Imaging.ImageFormat.Png)
+                    Return PdfSharp.Drawing.XImage.FromStream(New MemoryStream(ms.ToArray()))
+                End Using
+            End Try
+        End Function
     End Class
 End Namespace

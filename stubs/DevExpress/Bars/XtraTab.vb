@@ -23,9 +23,27 @@ Namespace DevExpress.XtraTab
 
     Public Delegate Sub TabPageChangedEventHandler(sender As Object, e As TabPageChangedEventArgs)
 
+    ' A hidden page (PageVisible False) leaves its tab control's pages and comes back at the end when shown.
     Public Class XtraTabPage
         Inherits TabPage
+        Private mVisible As Boolean = True
+        Friend Owner As TabControl
         Public Property Image As Image
+        Public Property PageVisible As Boolean
+            Get
+                Return mVisible
+            End Get
+            Set(value As Boolean)
+                mVisible = value
+                Dim tc = TryCast(Parent, TabControl)
+                If Not value AndAlso tc IsNot Nothing Then
+                    Owner = tc
+                    tc.TabPages.Remove(Me)
+                ElseIf value AndAlso Parent Is Nothing AndAlso Owner IsNot Nothing Then
+                    Owner.TabPages.Add(Me)
+                End If
+            End Set
+        End Property
     End Class
 
     Public Class XtraTabControl
@@ -76,6 +94,15 @@ Namespace DevExpress.XtraTab
                 End If
             End Set
         End Property
+        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            Dim page = TryCast(e.Control, XtraTabPage)
+            If page IsNot Nothing AndAlso Not page.PageVisible Then
+                page.Owner = Me
+                TabPages.Remove(page)
+            End If
+        End Sub
+
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
             CheckPage()

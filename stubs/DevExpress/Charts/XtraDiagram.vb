@@ -60,9 +60,9 @@ Namespace DevExpress.XtraDiagram
             If Owner IsNot Nothing Then Owner.Invalidate()
         End Sub
         Public Property Tag As Object
-        Friend Property Position As PointF
-        Friend Property Width As Single = 100
-        Friend Property Height As Single = 60
+        Public Property Position As PointF
+        Public Property Width As Single = 100
+        Public Property Height As Single = 60
         Public ReadOnly Property Appearance As DiagramAppearance
         Public Property CanDelete As Boolean = True
         Public Property CanMove As Boolean = True
@@ -127,8 +127,8 @@ Namespace DevExpress.XtraDiagram
         Public Sub New()
             Appearance.BackColor = Color.Black
         End Sub
-        Friend Property BeginItem As DiagramItem
-        Friend Property EndItem As DiagramItem
+        Public Property BeginItem As DiagramItem
+        Public Property EndItem As DiagramItem
         Friend Property Content As String = ""
     End Class
 

@@ -31,6 +31,7 @@ Namespace DevExpress.XtraEditors
                 AddHandler mEditor.MouseDoubleClick, Sub(s, e) OnMouseDoubleClick(e)
                 AddHandler mEditor.MouseEnter, Sub(s, e) OnMouseEnter(e)
                 AddHandler mEditor.MouseLeave, Sub(s, e) OnMouseLeave(e)
+                AddHandler mEditor.MouseWheel, Sub(s, e) OnMouseWheel(New DevExpress.Utils.DXMouseEventArgs(e))
             End If
             Size = New Size(100, 20)
         End Sub

@@ -89,70 +89,69 @@ Namespace DevExpress.XtraEditors
         Inherits Splitter
     End Class
 
+    Public Class SplitGroupPanel
+        Inherits Panel
+        Public Property MinSize As Integer
+    End Class
+
+    ' Two panels with a splitter between them; the fixed panel keeps SplitterPosition as its size.
     Public Class SplitContainerControl
-        Inherits SplitContainer
+        Inherits Control
         Implements ISupportInitialize
-        Private Sub InitBegin() Implements ISupportInitialize.BeginInit
-        End Sub
-        Private Sub InitEnd() Implements ISupportInitialize.EndInit
-        End Sub
-        Private mPosition As Integer
+        Private ReadOnly mSplitter As New Splitter
+        Private mHorizontal As Boolean = True
+        Private mFixed As SplitFixedPanel = SplitFixedPanel.Panel1
+        Private mPosition As Integer = 100
         Private mCollapsed As Boolean
         Private mVisibility As SplitPanelVisibility
+        Private mArranging As Boolean
+
         Public Sub New()
-            Orientation = Orientation.Vertical
+            Controls.Add(Panel2)
+            Controls.Add(mSplitter)
+            Controls.Add(Panel1)
+            AddHandler mSplitter.SplitterMoved, Sub(s, e) If Not mArranging Then mPosition = FixedSize()
+            Arrange()
         End Sub
+        Public ReadOnly Property Panel1 As New SplitGroupPanel
+        Public ReadOnly Property Panel2 As New SplitGroupPanel
+        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+        Public Property CollapsePanel As SplitCollapsePanel
+
         Public Property Horizontal As Boolean
             Get
-                Return Orientation = Orientation.Vertical
+                Return mHorizontal
             End Get
             Set(value As Boolean)
-                Orientation = If(value, Orientation.Vertical, Orientation.Horizontal)
+                mHorizontal = value
+                Arrange()
+            End Set
+        End Property
+        Public Property FixedPanel As SplitFixedPanel
+            Get
+                Return mFixed
+            End Get
+            Set(value As SplitFixedPanel)
+                mFixed = value
+                Arrange()
             End Set
         End Property
         Public Property SplitterPosition As Integer
             Get
-                Return If(IsHandleCreated, If(FixedPanel = System.Windows.Forms.FixedPanel.Panel2, Length - SplitterDistance - SplitterWidth, SplitterDistance), mPosition)
+                Return mPosition
             End Get
             Set(value As Integer)
                 mPosition = value
-                ApplyPosition()
+                Arrange()
             End Set
         End Property
-        Private ReadOnly Property Length As Integer
-            Get
-                Return If(Orientation = Orientation.Vertical, Width, Height)
-            End Get
-        End Property
-        Private Sub ApplyPosition()
-            Dim d = If(FixedPanel = System.Windows.Forms.FixedPanel.Panel2, Length - mPosition - SplitterWidth, mPosition)
-            If d > Panel1MinSize AndAlso d < Length - Panel2MinSize - SplitterWidth Then SplitterDistance = d
-        End Sub
-        Protected Overrides Sub OnSizeChanged(e As EventArgs)
-            MyBase.OnSizeChanged(e)
-            If mPosition > 0 AndAlso Not IsHandleCreated Then ApplyPosition()
-        End Sub
-        Protected Overrides Sub OnHandleCreated(e As EventArgs)
-            MyBase.OnHandleCreated(e)
-            If mPosition > 0 Then ApplyPosition()
-        End Sub
-        Public Shadows Property FixedPanel As SplitFixedPanel
-            Get
-                Return CType(MyBase.FixedPanel, SplitFixedPanel)
-            End Get
-            Set(value As SplitFixedPanel)
-                MyBase.FixedPanel = CType(value, System.Windows.Forms.FixedPanel)
-                If mPosition > 0 Then ApplyPosition()
-            End Set
-        End Property
-        Public Property CollapsePanel As SplitCollapsePanel
         Public Property Collapsed As Boolean
             Get
                 Return mCollapsed
             End Get
             Set(value As Boolean)
                 mCollapsed = value
-                ShowPanels()
+                Arrange()
             End Set
         End Property
         Public Property PanelVisibility As SplitPanelVisibility
@@ -161,14 +160,47 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As SplitPanelVisibility)
                 mVisibility = value
-                ShowPanels()
+                Arrange()
             End Set
         End Property
-        Private Sub ShowPanels()
-            Panel1Collapsed = mVisibility = SplitPanelVisibility.Panel2 OrElse (mCollapsed AndAlso CollapsePanel = SplitCollapsePanel.Panel1)
-            Panel2Collapsed = Not Panel1Collapsed AndAlso (mVisibility = SplitPanelVisibility.Panel1 OrElse (mCollapsed AndAlso CollapsePanel = SplitCollapsePanel.Panel2))
+
+        Private ReadOnly Property Fixed As SplitGroupPanel
+            Get
+                Return If(mFixed = SplitFixedPanel.Panel2, Panel2, Panel1)
+            End Get
+        End Property
+        Private Function FixedSize() As Integer
+            Return If(mHorizontal, Fixed.Width, Fixed.Height)
+        End Function
+
+        Private Sub Arrange()
+            mArranging = True
+            Dim other = If(Fixed Is Panel1, Panel2, Panel1)
+            Dim near = If(mHorizontal, If(Fixed Is Panel1, DockStyle.Left, DockStyle.Right), If(Fixed Is Panel1, DockStyle.Top, DockStyle.Bottom))
+            Fixed.Dock = near
+            mSplitter.Dock = near
+            other.Dock = DockStyle.Fill
+            If mHorizontal Then Fixed.Width = mPosition Else Fixed.Height = mPosition
+            mSplitter.MinSize = Math.Max(1, Fixed.MinSize)
+            mSplitter.MinExtra = Math.Max(1, other.MinSize)
+            Dim hide1 = mVisibility = SplitPanelVisibility.Panel2 OrElse (mCollapsed AndAlso CollapsePanel = SplitCollapsePanel.Panel1)
+            Dim hide2 = Not hide1 AndAlso (mVisibility = SplitPanelVisibility.Panel1 OrElse (mCollapsed AndAlso CollapsePanel = SplitCollapsePanel.Panel2))
+            Panel1.Visible = Not hide1
+            Panel2.Visible = Not hide2
+            mSplitter.Visible = Not hide1 AndAlso Not hide2
+            If hide1 Then Panel2.Dock = DockStyle.Fill
+            If hide2 Then Panel1.Dock = DockStyle.Fill
+            ' Docking takes the back-most first: the fixed panel, then the splitter, then the filling panel.
+            Fixed.SendToBack()
+            other.BringToFront()
+            mArranging = False
         End Sub
-        Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
+
+        Private Sub InitBegin() Implements ISupportInitialize.BeginInit
+        End Sub
+        Private Sub InitEnd() Implements ISupportInitialize.EndInit
+            Arrange()
+        End Sub
     End Class
 
     Public Class BaseListBoxControl
@@ -548,6 +580,22 @@ Namespace DevExpress.Utils
     Public Class FlyoutPanelButtonOptions
         Public Property ButtonPanelLocation As FlyoutPanelButtonPanelLocation
         Public Property ShowButtonPanel As Boolean
+    End Class
+
+    ' A small "please wait" window, shown from its creation until it is disposed.
+    Public Class WaitDialogForm
+        Inherits Form
+        Public Sub New(caption As String, title As String)
+            Text = title
+            FormBorderStyle = FormBorderStyle.FixedToolWindow
+            StartPosition = FormStartPosition.CenterScreen
+            ShowInTaskbar = False
+            TopMost = True
+            ClientSize = New Size(260, 60)
+            Controls.Add(New Label With {.Text = caption, .Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter})
+            Show()
+            Refresh()
+        End Sub
     End Class
 
     ' A panel shown over its OwnerControl when called up, hidden otherwise.

@@ -159,6 +159,17 @@ Namespace DevExpress.Utils
         End Function
     End Class
 
+    Public Class DXMouseEventArgs
+        Inherits MouseEventArgs
+        Public Sub New(e As MouseEventArgs)
+            MyBase.New(e.Button, e.Clicks, e.X, e.Y, e.Delta)
+        End Sub
+        Public Property Handled As Boolean
+        Public Shared Function GetMouseArgs(e As MouseEventArgs) As DXMouseEventArgs
+            Return If(TryCast(e, DXMouseEventArgs), New DXMouseEventArgs(e))
+        End Function
+    End Class
+
     Public Class ToolTipControlInfo
         Public Sub New()
         End Sub

@@ -159,6 +159,10 @@ Namespace DevExpress.XtraRichEdit.API.Native
             Return Insert(position, text, text.Length)
         End Function
 
+        Public Function AppendText(ByVal text As String) As DocumentRange
+            Return InsertText(Range.End, text)
+        End Function
+
         Public Function InsertHtmlText(ByVal position As DocumentPosition, ByVal htmlText As String) As DocumentRange
             Return InsertText(position, RichEditControl.HtmlToText(htmlText))
         End Function

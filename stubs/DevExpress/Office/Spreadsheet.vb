@@ -118,11 +118,32 @@ Namespace DevExpress.Spreadsheet
 
         Public ReadOnly Property DefinedNames As New DefinedNameCollection(Me)
 
+        Public ReadOnly Property Rows As New RowCollection(Me)
+
         Public ReadOnly Property CustomCellInplaceEditors As CustomCellInplaceEditorCollection
             Get
                 Return sEditors.GetValue(Sheet, Function(s) New CustomCellInplaceEditorCollection)
             End Get
         End Property
+    End Class
+
+    ' Rows by zero-based index; the cells below move with an insert or a removal.
+    Public Class RowCollection
+        Private ReadOnly mSheet As Worksheet
+
+        Friend Sub New(ByVal sheet As Worksheet)
+            mSheet = sheet
+        End Sub
+
+        Public Sub Insert(ByVal rowIndex As Integer)
+            mSheet.Sheet.Row(rowIndex + 1).InsertRowsAbove(1)
+            mSheet.Book.Changed?.Invoke()
+        End Sub
+
+        Public Sub Remove(ByVal rowIndex As Integer)
+            mSheet.Sheet.Row(rowIndex + 1).Delete()
+            mSheet.Book.Changed?.Invoke()
+        End Sub
     End Class
 
     Public Class DefinedNameCollection
@@ -162,6 +183,22 @@ Namespace DevExpress.Spreadsheet
             End Get
         End Property
 
+        Public ReadOnly Property TopRowIndex As Integer
+            Get
+                Return XRange.RangeAddress.FirstAddress.RowNumber - 1
+            End Get
+        End Property
+
+        Public ReadOnly Property BottomRowIndex As Integer
+            Get
+                Return XRange.RangeAddress.LastAddress.RowNumber - 1
+            End Get
+        End Property
+
+        Public Function GetReferenceA1() As String
+            Return If(XRange.RangeAddress.FirstAddress.Equals(XRange.RangeAddress.LastAddress), XRange.RangeAddress.FirstAddress.ToStringRelative(), XRange.RangeAddress.ToStringRelative())
+        End Function
+
         Public Function GetEnumerator() As IEnumerator(Of Cell) Implements IEnumerable(Of Cell).GetEnumerator
             Return XRange.Cells(False).Select(Function(c) New Cell(Book, c)).GetEnumerator()
         End Function
@@ -179,6 +216,18 @@ Namespace DevExpress.Spreadsheet
             mBook = book
             XCell = cell
         End Sub
+
+        Public ReadOnly Property RowIndex As Integer
+            Get
+                Return XCell.Address.RowNumber - 1
+            End Get
+        End Property
+
+        Public ReadOnly Property ColumnIndex As Integer
+            Get
+                Return XCell.Address.ColumnNumber - 1
+            End Get
+        End Property
 
         ' Nothing for an empty cell; otherwise a Double, String, Boolean or Date.
         Public Property Value As Object
@@ -206,10 +255,32 @@ End Namespace
 
 Namespace DevExpress.XtraSpreadsheet
 
+    Public Class SpreadsheetCellCancelEventArgs
+        Inherits CancelEventArgs
+
+        Public Sub New(ByVal worksheet As Spreadsheet.Worksheet, ByVal cell As Spreadsheet.Cell)
+            Me.Worksheet = worksheet
+            Me.Cell = cell
+        End Sub
+
+        Public ReadOnly Property Worksheet As Spreadsheet.Worksheet
+        Public ReadOnly Property Cell As Spreadsheet.Cell
+    End Class
+
     Public Class SpreadsheetControl
         Inherits DataGridView
 
         Private mBook As Spreadsheet.Workbook
+
+        ' Before a cell of the active sheet is edited; Cancel keeps it as it is.
+        Public Shadows Event CellBeginEdit(ByVal sender As Object, ByVal e As SpreadsheetCellCancelEventArgs)
+
+        Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+            Dim args As New SpreadsheetCellCancelEventArgs(ActiveWorksheet, ActiveWorksheet.Cells(e.RowIndex, e.ColumnIndex))
+            RaiseEvent CellBeginEdit(Me, args)
+            e.Cancel = args.Cancel
+            MyBase.OnCellBeginEdit(e)
+        End Sub
 
         Public Sub New()
             VirtualMode = True
