@@ -265,6 +265,7 @@ Public Class frmDoc
                 drC("CT_UIID") = mUIID
                 drC("CT_CUSER") = sysParams(1)
                 drC("CT_SIGN_TYPE") = 0
+                drC("CT_ACTIVE") = "Y"
                 dsC.Tables(0).Rows.Add(drC)
                 AppDB.AddNew(sysParams, dsC)
             End If

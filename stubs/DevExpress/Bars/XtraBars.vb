@@ -317,9 +317,10 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
         Public Sub New()
         End Sub
-        Public Sub New(manager As BarManager, caption As String)
+        Public Sub New(manager As BarManager, caption As String, Optional imageIndex As Integer = -1)
             Me.Manager = manager
             Me.Caption = caption
+            Me.ImageIndex = imageIndex
             If manager IsNot Nothing Then manager.Items.Add(Me)
         End Sub
         Public Property ButtonStyle As BarButtonStyle

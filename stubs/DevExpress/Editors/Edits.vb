@@ -51,7 +51,17 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
         Public Property MenuManager As Object
         Public Property EnterMoveNextControl As Boolean
+        Private Shared ReadOnly Tips As New ToolTip
+        Private mToolTip As String
         Public Property ToolTip As String
+            Get
+                Return mToolTip
+            End Get
+            Set(value As String)
+                mToolTip = value
+                Tips.SetToolTip(If(mEditor, Me), value)
+            End Set
+        End Property
         Public Property ToolTipTitle As String
         Public Property SuperTip As DevExpress.Utils.SuperToolTip
         Public Property ErrorText As String
@@ -227,6 +237,8 @@ Namespace DevExpress.XtraEditors
         Inherits TextEdit
         Private mButtons As FlowLayoutPanel
 
+        Private ReadOnly mDefaultDrop As New EditorButton(ButtonPredefines.Combo)
+
         Public Sub New()
             mButtons = New FlowLayoutPanel With {.Dock = DockStyle.Right, .AutoSize = True, .WrapContents = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
             Controls.Add(mButtons)
@@ -248,6 +260,17 @@ Namespace DevExpress.XtraEditors
             Return b.Visible
         End Function
 
+        ' An editor with a drop-down shows its arrow even when no such button was added.
+        Protected Overridable ReadOnly Property HasDropDown As Boolean
+            Get
+                Return False
+            End Get
+        End Property
+
+        Protected Overridable Sub OnEditorButtonClick(b As EditorButton)
+            PerformClick(b)
+        End Sub
+
         Public Sub PerformClick(b As EditorButton)
             Dim e As New ButtonPressedEventArgs(b)
             RaiseEvent ButtonPressed(Me, e)
@@ -260,16 +283,27 @@ Namespace DevExpress.XtraEditors
             If mButtons Is Nothing Then Return
             Dim tb = TryCast(mEditor, TextBoxBase)
             If tb IsNot Nothing AndAlso Properties.TextEditStyle <> TextEditStyles.Standard Then tb.ReadOnly = True
-            mEditor.Visible = Properties.TextEditStyle <> TextEditStyles.HideTextEditor
-            mButtons.Dock = If(mEditor.Visible, DockStyle.Right, DockStyle.Fill)
-            mButtons.Controls.Clear()
-            For Each b In Properties.Buttons
-                If Not ShowsButton(b) Then Continue For
+            Dim all = Properties.Buttons.ToList()
+            If HasDropDown AndAlso Not all.Any(Function(x) x.Kind = ButtonPredefines.Combo OrElse x.Kind = ButtonPredefines.DropDown OrElse x.Kind = ButtonPredefines.Down OrElse x.Kind < 0) Then all.Add(mDefaultDrop)
+            all = all.Where(Function(x) ShowsButton(x)).ToList()
+            ' Settings that leave the same buttons (a style switched on mouse moves) only refresh their state.
+            If all.SequenceEqual(mButtons.Controls.Cast(Of Control).Select(Function(c) CType(c.Tag, EditorButton))) Then
+                For Each c As Control In mButtons.Controls
+                    c.Enabled = CType(c.Tag, EditorButton).Enabled
+                Next
+                Return
+            End If
+            For Each c In mButtons.Controls.Cast(Of Control).ToList()
+                c.Dispose()
+            Next
+            For Each b In all
                 Dim eb = b
-                Dim btn As New Button With {.Text = If(String.IsNullOrEmpty(b.Caption), ButtonGlyph(b.Kind), b.Caption), .Enabled = b.Enabled, .Tag = b,
-                    .Margin = Padding.Empty, .Padding = Padding.Empty, .Height = 20, .Width = If(b.Width > 0, b.Width, 24), .Image = b.Image, .FlatStyle = FlatStyle.Flat, .TabStop = False}
-                If Not mEditor.Visible Then btn.Dock = DockStyle.Fill
-                AddHandler btn.Click, Sub(s, e) PerformClick(eb)
+                Dim glyph = If(String.IsNullOrEmpty(b.Caption), ButtonGlyph(b.Kind), b.Caption)
+                Dim btn As New Button With {.Enabled = b.Enabled, .Tag = b, .Margin = Padding.Empty, .Padding = Padding.Empty, .Height = 20,
+                    .Width = If(b.Width > 0, b.Width, Math.Max(24, TextRenderer.MeasureText(glyph, Font).Width + 8)), .Image = b.Image, .TabStop = False}
+                ' The button's own text would be clipped at this height, so its glyph or caption is drawn over it.
+                If b.Image Is Nothing Then AddHandler btn.Paint, Sub(s, e) TextRenderer.DrawText(e.Graphics, glyph, Font, btn.ClientRectangle, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+                AddHandler btn.Click, Sub(s, e) OnEditorButtonClick(eb)
                 mButtons.Controls.Add(btn)
             Next
         End Sub
@@ -297,8 +331,14 @@ Namespace DevExpress.XtraEditors
         End Function
         Protected Overrides Function ShowsButton(b As EditorButton) As Boolean
             ' The inner drop-down list draws its own arrow.
-            Return b.Visible AndAlso Not (TypeOf mEditor Is ComboBox AndAlso (b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.DropDown OrElse b.Kind = ButtonPredefines.Down OrElse b.Kind < 0))
+            Return b.Visible AndAlso Not (TypeOf mEditor Is ComboBox AndAlso IsDropButton(b))
         End Function
+        Protected Shared Function IsDropButton(b As EditorButton) As Boolean
+            Return b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.DropDown OrElse b.Kind = ButtonPredefines.Down OrElse b.Kind < 0
+        End Function
+        Protected Overrides Sub OnEditorButtonClick(b As EditorButton)
+            If IsDropButton(b) Then ShowPopup() Else MyBase.OnEditorButtonClick(b)
+        End Sub
         Public Overridable Sub ShowPopup()
             Dim cb = TryCast(mEditor, ComboBox)
             If cb IsNot Nothing Then cb.DroppedDown = True
@@ -309,99 +349,116 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ' A text box whose drop-down button (or, when typing is off, a click on the text) lists Properties.Items.
     Public Class ComboBoxEdit
         Inherits PopupBaseEdit
+        Private ReadOnly mList As New ListBox With {.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle, .IntegralHeight = False}
+        Private mDrop As Form
+        Private mIndex As Integer = -1
 
         Public Sub New()
-            AddHandler Combo.SelectedIndexChanged, AddressOf ComboSelected
+            AddHandler mList.MouseClick, Sub(s, e) Choose(mList.SelectedIndex)
+            AddHandler mList.KeyDown, Sub(s, e) If e.KeyCode = Keys.Enter Then Choose(mList.SelectedIndex)
+            AddHandler mEditor.MouseClick, Sub(s, e) If Properties.TextEditStyle <> TextEditStyles.Standard Then ShowPopup()
+            AddHandler mEditor.KeyDown, AddressOf EditorKeyDown
             ApplyProperties()
         End Sub
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
             Return New RepositoryItemComboBox
-        End Function
-        Protected Overrides Function CreateEditor() As Control
-            Return New ComboBox With {.FlatStyle = FlatStyle.Flat}
         End Function
         Public Shadows ReadOnly Property Properties As RepositoryItemComboBox
             Get
                 Return CType(mProps, RepositoryItemComboBox)
             End Get
         End Property
-        Private ReadOnly Property Combo As ComboBox
-            Get
-                Return CType(mEditor, ComboBox)
-            End Get
-        End Property
 
         Public Event SelectedIndexChanged As EventHandler
         Public Event SelectedValueChanged As EventHandler
 
-        Private Sub ComboSelected(sender As Object, e As EventArgs)
-            If Not mSyncing AndAlso Combo.SelectedIndex >= 0 Then SetEditValue(Combo.SelectedItem, True)
-            RaiseEvent SelectedIndexChanged(Me, e)
-            RaiseEvent SelectedValueChanged(Me, e)
+        Protected Overrides ReadOnly Property HasDropDown As Boolean
+            Get
+                Return True
+            End Get
+        End Property
+
+        Private Sub Choose(index As Integer)
+            ClosePopup()
+            If index >= 0 AndAlso Not Properties.ReadOnly Then SelectedIndex = index
         End Sub
 
-        Protected Overrides Sub EditorTextChanged(sender As Object, e As EventArgs)
-            If mSyncing OrElse Combo.SelectedIndex >= 0 AndAlso Object.Equals(Combo.SelectedItem?.ToString(), Combo.Text) Then Return
-            SetEditValue(Combo.Text, True)
+        Private Sub EditorKeyDown(sender As Object, e As KeyEventArgs)
+            If Properties.ReadOnly OrElse Properties.Items.Count = 0 Then Return
+            If e.KeyCode = Keys.Down AndAlso e.Alt Then
+                ShowPopup()
+            ElseIf e.KeyCode = Keys.Down Then
+                SelectedIndex = Math.Min(SelectedIndex + 1, Properties.Items.Count - 1)
+            ElseIf e.KeyCode = Keys.Up Then
+                SelectedIndex = Math.Max(SelectedIndex - 1, 0)
+            Else
+                Return
+            End If
+            e.Handled = True
         End Sub
 
-        Protected Overrides Sub ShowValue(value As Object)
-            Show(Sub()
-                     Dim i = Properties.Items.IndexOf(value)
-                     If i < 0 AndAlso value IsNot Nothing Then i = Properties.Items.IndexOf(value.ToString())
-                     Dim changed = Combo.SelectedIndex <> i
-                     Combo.SelectedIndex = i
-                     If i < 0 Then Combo.Text = mProps.GetDisplayText(value)
-                     If changed Then
-                         RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
-                         RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
-                     End If
-                 End Sub)
+        Public Overrides Sub ShowPopup()
+            If Properties.ReadOnly OrElse Not Enabled Then Return
+            mList.Items.Clear()
+            mList.Items.AddRange(Properties.Items.Select(Function(i) CObj(mProps.GetDisplayText(i))).ToArray())
+            mList.SelectedIndex = SelectedIndex
+            Dim rows = Math.Max(1, Math.Min(Properties.Items.Count, Properties.DropDownRows))
+            If mDrop Is Nothing Then
+                mDrop = New Form With {.FormBorderStyle = FormBorderStyle.None, .ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual, .TopMost = True}
+                mList.Dock = DockStyle.Fill
+                mDrop.Controls.Add(mList)
+                AddHandler mDrop.Deactivate, Sub(s, e) ClosePopup()
+            End If
+            mDrop.Size = New Size(Math.Max(Width, 60), rows * mList.ItemHeight + 6)
+            mDrop.Location = PointToScreen(New Point(0, Height))
+            mDrop.Show(FindForm())
+            mList.Focus()
+        End Sub
+
+        Public Overrides Sub ClosePopup()
+            If mDrop IsNot Nothing Then mDrop.Hide()
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso mDrop IsNot Nothing Then mDrop.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
 
         Public Property SelectedIndex As Integer
             Get
-                Return Combo.SelectedIndex
+                Dim i = Properties.Items.IndexOf(EditValue)
+                If i < 0 AndAlso EditValue IsNot Nothing Then
+                    Dim s = EditValue.ToString()
+                    i = Properties.Items.Cast(Of Object).ToList().FindIndex(Function(x) x IsNot Nothing AndAlso x.ToString() = s)
+                End If
+                Return i
             End Get
             Set(value As Integer)
                 EditValue = If(value >= 0 AndAlso value < Properties.Items.Count, Properties.Items(value), Nothing)
             End Set
         End Property
 
-        Public Overrides Property Text As String
-            Get
-                Return mProps.GetDisplayText(EditValue)
-            End Get
-            Set(value As String)
-                EditValue = value
-            End Set
-        End Property
-
         Public Property SelectedItem As Object
             Get
-                Return Combo.SelectedItem
+                Dim i = SelectedIndex
+                Return If(i >= 0, Properties.Items(i), Nothing)
             End Get
             Set(value As Object)
                 EditValue = value
             End Set
         End Property
 
-        Public Overrides Sub ApplyProperties()
-            MyBase.ApplyProperties()
-            Dim cb = TryCast(mEditor, ComboBox)
-            If cb Is Nothing OrElse Properties Is Nothing Then Return
-            Show(Sub()
-                     cb.DropDownStyle = If(Properties.TextEditStyle = TextEditStyles.Standard AndAlso Not Properties.ReadOnly, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
-                     cb.Enabled = Not Properties.ReadOnly OrElse Not Enabled
-                     If Not cb.Items.Cast(Of Object).SequenceEqual(Properties.Items) Then
-                         cb.Items.Clear()
-                         cb.Items.AddRange(Properties.Items.ToArray())
-                     End If
-                     cb.MaxDropDownItems = Math.Max(1, Properties.DropDownRows)
-                 End Sub)
-            ShowValue(EditValue)
+        Protected Overrides Sub OnEditValueChanged()
+            MyBase.OnEditValueChanged()
+            Dim i = SelectedIndex
+            If i <> mIndex Then
+                mIndex = i
+                RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+                RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
+            End If
         End Sub
     End Class
 
@@ -421,16 +478,21 @@ Namespace DevExpress.XtraEditors
         ' The list of a lookup: tells when a selection comes from binding to its rows rather than from the user.
         Protected Class LookUpList
             Inherits ComboBox
-            Public Property Binding As Boolean
+            Private mDepth As Integer
+            Public ReadOnly Property Binding As Boolean
+                Get
+                    Return mDepth > 0
+                End Get
+            End Property
             Public Event Rebound As EventHandler
             Private Sub Bind(action As Action)
-                Binding = True
+                mDepth += 1
                 Try
                     action()
                 Finally
-                    Binding = False
+                    mDepth -= 1
                 End Try
-                RaiseEvent Rebound(Me, EventArgs.Empty)
+                If mDepth = 0 Then RaiseEvent Rebound(Me, EventArgs.Empty)
             End Sub
             Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
                 Bind(Sub() MyBase.OnBindingContextChanged(e))
@@ -714,6 +776,8 @@ Namespace DevExpress.XtraEditors
         Inherits PopupBaseEdit
         Public Sub New()
             AddHandler Picker.ValueChanged, Sub(s, e) If Not mSyncing Then SetEditValue(Picker.Value, True)
+            ' Choosing the date already shown (today, when empty) also gives the editor its value.
+            AddHandler Picker.CloseUp, Sub(s, e) If Not mSyncing Then SetEditValue(Picker.Value, True)
             ShowValue(Nothing)
             ApplyProperties()
         End Sub
@@ -829,13 +893,18 @@ Namespace DevExpress.XtraEditors
     Public Class ColorEdit
         Inherits PopupBaseEdit
         Public Sub New()
-            Properties.Buttons.Add(New EditorButton(ButtonPredefines.Combo))
-            AddHandler ButtonClick, AddressOf PickColor
+            ApplyProperties()
         End Sub
+        Protected Overrides ReadOnly Property HasDropDown As Boolean
+            Get
+                Return True
+            End Get
+        End Property
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
             Return New RepositoryItemColorEdit
         End Function
-        Private Sub PickColor(sender As Object, e As ButtonPressedEventArgs)
+        Public Overrides Sub ShowPopup()
+            If Properties.ReadOnly Then Return
             Using d As New ColorDialog With {.Color = Color}
                 If d.ShowDialog(Me) = DialogResult.OK Then SetEditValue(d.Color, True)
             End Using

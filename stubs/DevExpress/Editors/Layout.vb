@@ -339,8 +339,11 @@ Namespace DevExpress.XtraLayout
             For Each i In g.Items.OfType(Of LayoutControlItem)()
                 If i.TextVisible AndAlso i.TextSize.Width = 0 AndAlso Not String.IsNullOrEmpty(i.Text) Then autoText = Math.Max(autoText, TextRenderer.MeasureText(i.Text, Font).Width)
             Next
+            ' A hidden item alone in its row gives its height to the items below it.
+            Dim gaps = g.Items.Where(Function(i) i.Visibility = LayoutVisibility.Never AndAlso Not g.Items.Any(Function(o) o IsNot i AndAlso o.Visibility <> LayoutVisibility.Never AndAlso o.Location.Y < i.Location.Y + i.Height AndAlso o.Location.Y + o.Height > i.Location.Y)).ToList()
             For Each item In g.Items
-                Dim r As New Rectangle(origin.X + CInt(item.Location.X * sx), origin.Y + item.Location.Y, CInt(item.Width * sx), item.Height)
+                Dim shift = gaps.Where(Function(h) h.Location.Y + h.Height <= item.Location.Y).Sum(Function(h) h.Height)
+                Dim r As New Rectangle(origin.X + CInt(item.Location.X * sx), origin.Y + item.Location.Y - shift, CInt(item.Width * sx), item.Height)
                 Dim shown = visible AndAlso item.Visibility <> LayoutVisibility.Never
                 Dim sub_ = TryCast(item, LayoutControlGroup)
                 If sub_ IsNot Nothing Then
@@ -364,7 +367,9 @@ Namespace DevExpress.XtraLayout
                         mCaptions.Add(Tuple.Create(ci.Text, New Rectangle(cr.X, cr.Y, cr.Width, h), item))
                         cr = New Rectangle(cr.X, cr.Y + h + dist, cr.Width, Math.Max(1, cr.Height - h - dist))
                     Else
-                        Dim w = If(ci.TextSize.Width > 0, ci.TextSize.Width, autoText)
+                        ' The caption keeps its set width unless that would leave the control less than 60% of a narrow item.
+                        Dim w = CInt(If(ci.TextSize.Width > 0, ci.TextSize.Width, autoText) * Math.Min(1.0, sx))
+                        w = Math.Min(w, Math.Max(TextRenderer.MeasureText(ci.Text, Font).Width + 2, CInt(cr.Width * 0.4)))
                         mCaptions.Add(Tuple.Create(ci.Text, New Rectangle(cr.X, cr.Y, w, cr.Height), item))
                         cr = New Rectangle(cr.X + w + dist, cr.Y, Math.Max(1, cr.Width - w - dist), cr.Height)
                     End If
@@ -387,7 +392,8 @@ Namespace DevExpress.XtraLayout
             For Each c In mCaptions
                 If c.Item3.Visibility = LayoutVisibility.Never OrElse Not IsShown(c.Item3) Then Continue For
                 Dim color = If(c.Item3.AppearanceItemCaption.ForeColor.IsEmpty, ForeColor, c.Item3.AppearanceItemCaption.ForeColor)
-                TextRenderer.DrawText(e.Graphics, c.Item1, If(c.Item3.AppearanceItemCaption.Font, Font), c.Item2, color, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.EndEllipsis)
+                Dim align = If(c.Item3.AppearanceItemCaption.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far, TextFormatFlags.Right, TextFormatFlags.Left)
+                TextRenderer.DrawText(e.Graphics, c.Item1, If(c.Item3.AppearanceItemCaption.Font, Font), c.Item2, color, TextFormatFlags.VerticalCenter Or align Or TextFormatFlags.EndEllipsis)
             Next
         End Sub
 
