@@ -332,7 +332,7 @@ Partial Public Class frmMain
                     ' The icon is loaded from Apply\Icon under the start path. A missing file
                     ' throws, and the catch then skips the remaining shortcuts and every UR_START
                     ' page below.
-                    mNavBarItem.LargeImage = System.Drawing.Image.FromFile(G_StartPath + "Apply\Icon\" + dr("UR_ICON").ToString)
+                    mNavBarItem.LargeImage = System.Drawing.Image.FromFile((G_StartPath + "Apply\Icon\" + dr("UR_ICON").ToString).Replace("\", IO.Path.DirectorySeparatorChar))
                     mNavBarItem.Tag = dr
                     AddHandler mNavBarItem.LinkClicked, AddressOf NavBarItem_LinkClicked
                     NavBarControl1.Items.Add(mNavBarItem)

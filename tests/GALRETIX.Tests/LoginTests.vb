@@ -16,8 +16,10 @@ Public Class LoginTests
         Array.Copy(mFx.SysParams, modBas.sysParams, 10)
         modBas.sysParams(1) = ""
         GALRETIX.Settings.Default.WebService = mFx.Host.Url
+        modBas.G_SoftType = "velmeria"
         If modBas.G_Main Is Nothing Then modBas.G_Main = New frmMain
         Dim f As New frmLoginSass
+        f.Show()
         f.getConfigResult(FileServer.getDatabaseConnetString(modBas.sysParams, Nothing))
         f.ComboBoxEdit3.Text = sUser
         f.TextEdit1.Text = sPwd

@@ -395,16 +395,6 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    Public Class RepositoryItemTokenEdit
-        Inherits RepositoryItemTextEdit
-        Public ReadOnly Property Tokens As New TokenEditTokenCollection
-        Public ReadOnly Property Separators As New List(Of String)
-        Public Property EditMode As TokenEditMode
-        Public Property DropDownShowMode As TokenEditDropDownShowMode
-        Public Property DeleteTokenOnGlyphClick As DevExpress.Utils.DefaultBoolean
-        Public Property PopupPanel As DevExpress.Utils.FlyoutPanel
-    End Class
-
     Public Class TokenEditBeforeShowPopupPanelEventArgs
         Inherits EventArgs
         Public Sub New(description As String, value As Object)
@@ -707,5 +697,17 @@ Namespace DevExpress.UserSkins
     Public Class BonusSkins
         Public Shared Sub Register()
         End Sub
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraEditors.Repository
+    Public Class RepositoryItemTokenEdit
+        Inherits RepositoryItemTextEdit
+        Public ReadOnly Property Tokens As New DevExpress.XtraEditors.TokenEditTokenCollection
+        Public ReadOnly Property Separators As New List(Of String)
+        Public Property EditMode As DevExpress.XtraEditors.TokenEditMode
+        Public Property DropDownShowMode As DevExpress.XtraEditors.TokenEditDropDownShowMode
+        Public Property DeleteTokenOnGlyphClick As DevExpress.Utils.DefaultBoolean
+        Public Property PopupPanel As DevExpress.Utils.FlyoutPanel
     End Class
 End Namespace

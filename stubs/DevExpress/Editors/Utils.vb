@@ -81,6 +81,34 @@ Namespace DevExpress.Utils
     Public Class ImageCollectionStreamer
     End Class
 
+    ' The images of an ImageCollection. The designers name slots (SetKeyName) of a stream that this
+    ' stand-in cannot read, so a named slot past the end gets a blank image of the collection's size.
+    Public Class ImageCollectionImages
+        Private ReadOnly mOwner As ImageCollection
+        Friend Sub New(owner As ImageCollection)
+            mOwner = owner
+        End Sub
+        Public Sub SetKeyName(index As Integer, name As String)
+            While mOwner.List.Images.Count <= index
+                mOwner.List.Images.Add(New Bitmap(mOwner.ImageSize.Width, mOwner.ImageSize.Height))
+            End While
+            mOwner.List.Images.SetKeyName(index, name)
+        End Sub
+        Public Sub Add(key As String, image As Image)
+            mOwner.List.Images.Add(key, image)
+        End Sub
+        Default Public ReadOnly Property Item(index As Integer) As Image
+            Get
+                Return mOwner.List.Images(index)
+            End Get
+        End Property
+        Public ReadOnly Property Count As Integer
+            Get
+                Return mOwner.List.Images.Count
+            End Get
+        End Property
+    End Class
+
     Public Class ImageCollection
         Inherits Component
         Implements ISupportInitialize
@@ -90,9 +118,10 @@ Namespace DevExpress.Utils
         Public Sub New(container As IContainer)
             container.Add(Me)
         End Sub
-        Public ReadOnly Property Images As ImageList.ImageCollection
+        Public ReadOnly Property Images As New ImageCollectionImages(Me)
+        Friend ReadOnly Property List As ImageList
             Get
-                Return mList.Images
+                Return mList
             End Get
         End Property
         Public Property ImageSize As Size
