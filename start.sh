@@ -18,6 +18,7 @@ service() {
   build stubs/WebService/WebService.vbproj
   mono stubs/WebService/bin/Release/WebService.exe Url=http://127.0.0.1:$PORT/ "$@"
 }
+mkdir -p "$HOME/Desktop"   # the client puts its shortcut on the desktop
 case "${1:-client}" in
   service) service ;;
   client)

@@ -51,7 +51,7 @@ Public Class frmLoginSass
 
                     Dim sList() = filepath.Split("_".ToCharArray)
 
-                    PictureBox1.BackgroundImage = Bitmap.FromFile(filepath)
+                    PictureBox1.BackgroundImage = Bitmap.FromFile(filepath.Replace("\", IO.Path.DirectorySeparatorChar))
                     TableLayoutPanel1.BackgroundImage = PictureBox1.BackgroundImage
 
                     Dim sc1 As Color = Color.FromName(sList(1))
@@ -83,7 +83,7 @@ Public Class frmLoginSass
 
 
                 Else
-                    PictureBox1.BackgroundImage = Bitmap.FromFile(filepath)
+                    PictureBox1.BackgroundImage = Bitmap.FromFile(filepath.Replace("\", IO.Path.DirectorySeparatorChar))
                     TableLayoutPanel1.BackgroundImage = PictureBox1.BackgroundImage
                 End If
 
