@@ -10,7 +10,7 @@ Public Class frmImageAi
         Dim sFile As String = openDialogFile("Image Files(*.jpg;*.jpeg;*.png;*.bmp;)|*.jpg;*.jpeg;*.png;*.bmp;", False)
         If sFile = "" Then Exit Sub
         Try
-            PictureEdit1.Image = Image.FromFile(sFile)
+            PictureEdit1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(sFile)))
             BdCloud1.getCloudOcr(sFile)
         Catch ex As Exception
             ShowError(ex, "frmImageAi SimpleButton1_Click", Me, False)

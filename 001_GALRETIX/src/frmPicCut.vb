@@ -66,7 +66,7 @@ Public Class frmPicCut
     ''' <summary>Shows the cut lines over a fresh copy of the file, as frmPicSplit does.</summary>
     Private Sub drawGrid()
         If PictureEdit1.Tag Is Nothing Then Exit Sub
-        Dim myBitmap As New Bitmap(PictureEdit1.Tag.ToString)
+        Dim myBitmap As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(PictureEdit1.Tag.ToString)))
         Using g As Graphics = Graphics.FromImage(myBitmap)
             Dim w As Single = myBitmap.Width / Convert.ToSingle(SpinEditX.Value)
             Dim h As Single = myBitmap.Height / Convert.ToSingle(SpinEditY.Value)
@@ -102,7 +102,7 @@ Public Class frmPicCut
         IO.Directory.CreateDirectory(sPath)
         Dim iCount As Integer = 0
         Dim ds As DataSet = AppDB.GetStruct(sysParams, "TNB_IMAGE_LIST_SPLIT", "")
-        Using myBitmap As New Bitmap(sFile)
+        Using myBitmap As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(sFile)))
             Dim w As Integer = myBitmap.Width \ mCutX
             Dim h As Integer = myBitmap.Height \ mCutY
             For j As Integer = 0 To mCutY - 1
@@ -110,7 +110,9 @@ Public Class frmPicCut
                     Dim sLS_ID As String = GetNewGUID()
                     Dim sLocal As String = sPath & sLS_ID & sExt
                     Using part As Bitmap = myBitmap.Clone(New Rectangle(i * w, j * h, w, h), myBitmap.PixelFormat)
-                        part.Save(sLocal, myBitmap.RawFormat)
+                        Using fs As IO.Stream = IO.File.Create(sLocal)
+                            part.Save(fs, myBitmap.RawFormat)
+                        End Using
                     End Using
                     Dim sRemote As String = My.Settings.SiteNo & "\Images\" & mIL_ID & "\" & sLS_ID & sExt
                     If Not FileServer.uploadFileFromWS(sysParams, "root", sRemote, sLocal, G_WS, "") Then Throw New Exception("切片上传失败：" & sRemote)

@@ -62,7 +62,7 @@ Public Class frmPicRobot
         Dim sNote As String = "无法读取"
         Try
             If sFile <> "" Then
-                Dim img As Image = Image.FromFile(sFile)
+                Dim img As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(sFile)))
                 PictureEdit1.Image = img
                 If hasContent(New Bitmap(img)) Then
                     iResult = 1

@@ -167,7 +167,7 @@ Public Class frmPics
             ' still opened for input and timing.
             Try
                 MyPicture1.PictureEdit1.Tag = sLocalFile
-                MyPicture1.PictureEdit1.Image = Image.FromFile(sLocalFile)
+                MyPicture1.PictureEdit1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(sLocalFile)))
                 MyPicture1.BarButtonItem18.Tag = MyPicture1.PictureEdit1.Image
             Catch ex As Exception
                 ShowError(ex, "文件下载失败！")

@@ -61,7 +61,7 @@ Public Class frmPicsType
                 PictureEdit1.Image = Nothing
                 PictureEdit1.Properties.NullText = "文件下载失败！"
             Else
-                PictureEdit1.Image = Image.FromFile(sFile)
+                PictureEdit1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(sFile)))
             End If
         Catch ex As Exception
             ShowError(ex, "downloadfile_frmPicsType_03 showData_03", Me, False)

@@ -449,8 +449,23 @@ Namespace DevExpress.XtraBars
         Inherits BarSubItem
     End Class
 
+    ' Lists the skins this stand-in knows; a click makes one the default look (UserLookAndFeel.Default.SkinName), checked when current.
     Public Class SkinBarSubItem
         Inherits BarSubItem
+        Private Shared ReadOnly SkinNames As String() = {"DevExpress Style", "VS2010", "Office 2019 Colorful", "The Bezier"}
+        Protected Overrides Function CreateView(inMenu As Boolean) As ToolStripItem
+            Dim v = DirectCast(MyBase.CreateView(inMenu), ToolStripDropDownItem)
+            AddHandler v.DropDownOpening, Sub(s, e)
+                                              v.DropDownItems.Clear()
+                                              For Each n In SkinNames
+                                                  Dim skin = n
+                                                  Dim it = DirectCast(v.DropDownItems.Add(skin, Nothing, Sub(s2, e2) DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(skin)), ToolStripMenuItem)
+                                                  it.Checked = (skin = DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName)
+                                              Next
+                                          End Sub
+            v.DropDownItems.Add(New ToolStripSeparator())
+            Return v
+        End Function
     End Class
 
     Public Class BarListItem

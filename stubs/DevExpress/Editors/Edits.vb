@@ -52,7 +52,7 @@ Namespace DevExpress.XtraEditors
         Public Property MenuManager As Object
         Public Property EnterMoveNextControl As Boolean
         Private Shared ReadOnly Tips As New ToolTip
-        Private mToolTip As String
+        Private mToolTip As String = ""
         Public Property ToolTip As String
             Get
                 Return mToolTip
@@ -62,7 +62,7 @@ Namespace DevExpress.XtraEditors
                 Tips.SetToolTip(If(mEditor, Me), value)
             End Set
         End Property
-        Public Property ToolTipTitle As String
+        Public Property ToolTipTitle As String = ""
         Public Property SuperTip As DevExpress.Utils.SuperToolTip
         Public Property ErrorText As String
         Public Property IsModified As Boolean

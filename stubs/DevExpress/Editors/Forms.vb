@@ -42,6 +42,9 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
         Public Property IconOptions As New FormIconOptions
+        ' Kept, not applied: the layouts are drawn at their own font's size (8 x 18), which Mono's smaller
+        ' default font would shrink until button captions no longer fit and vanish.
+        Public Shadows Property AutoScaleMode As AutoScaleMode
     End Class
 
     Public Class FormIconOptions
@@ -54,6 +57,7 @@ Namespace DevExpress.XtraEditors
         Inherits UserControl
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
+        Public Shadows Property AutoScaleMode As AutoScaleMode
     End Class
 
     Public Class XtraMessageBox

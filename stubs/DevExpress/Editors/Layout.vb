@@ -262,6 +262,8 @@ Namespace DevExpress.XtraLayout
         Private mRoot As LayoutControlGroup
         Private ReadOnly mCaptions As New List(Of Tuple(Of String, Rectangle, BaseLayoutItem))
         Private ReadOnly mFrames As New List(Of Tuple(Of String, Rectangle, BaseLayoutItem))
+        ' Controls that a disabled item or group turned off, so that only these come back on with it.
+        Private ReadOnly mLayoutOff As New HashSet(Of Control)
 
         Public Sub New()
             Root = New LayoutControlGroup With {.GroupBordersVisible = False, .TextVisible = False}
@@ -378,7 +380,11 @@ Namespace DevExpress.XtraLayout
                 ci.Control.Dock = DockStyle.None
                 ci.Control.Bounds = cr
                 ci.Control.Visible = shown
-                ci.Control.Enabled = ci.Enabled AndAlso g.Enabled
+                If Not (ci.Enabled AndAlso g.Enabled) Then
+                    If ci.Control.Enabled Then mLayoutOff.Add(ci.Control) : ci.Control.Enabled = False
+                ElseIf mLayoutOff.Remove(ci.Control) Then
+                    ci.Control.Enabled = True
+                End If
             Next
         End Sub
 

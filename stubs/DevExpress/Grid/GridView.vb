@@ -269,14 +269,21 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RaiseEvent RowClick(Me, New RowClickEventArgs(New MouseEventArgs(e.Button, e.Clicks, pt.X, pt.Y, e.Delta), e.RowIndex))
         End Sub
 
+        ' A style handler that reads a cell's display text formats that cell again: those nested calls raise no style events.
+        Private mInStyle As Boolean
         Friend Overrides Sub OnGridCellFormatting(e As DataGridViewCellFormattingEventArgs)
-            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse mInStyle Then Return
             Dim a As New AppearanceObject
             a.BackColor = e.CellStyle.BackColor
             a.ForeColor = e.CellStyle.ForeColor
             a.Font = If(e.CellStyle.Font, GridControl.Font)
-            RaiseEvent RowStyle(Me, New RowStyleEventArgs(e.RowIndex, a))
-            RaiseEvent RowCellStyle(Me, New RowCellStyleEventArgs(e.RowIndex, ColumnOf(GridControl.Columns(e.ColumnIndex)), a))
+            mInStyle = True
+            Try
+                RaiseEvent RowStyle(Me, New RowStyleEventArgs(e.RowIndex, a))
+                RaiseEvent RowCellStyle(Me, New RowCellStyleEventArgs(e.RowIndex, ColumnOf(GridControl.Columns(e.ColumnIndex)), a))
+            Finally
+                mInStyle = False
+            End Try
             If Not a.BackColor.IsEmpty Then e.CellStyle.BackColor = a.BackColor
             If Not a.ForeColor.IsEmpty Then e.CellStyle.ForeColor = a.ForeColor
             If a.Font IsNot Nothing Then e.CellStyle.Font = a.Font
