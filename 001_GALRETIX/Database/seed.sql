@@ -51,10 +51,6 @@ INSERT INTO TNB_UI (UI_ID, UI_MID, UI_PARENT_ID, UI_NAME, UI_LANG_GB, UI_LANG_EN
 INSERT INTO TNB_UI_ROLE (UR_ID, UR_UIID, UR_ROLE_ID, UR_ROLE_NAME, UR_INDEX, UR_START, UR_APPLY, UR_ADD, UR_MODIFY, UR_DEL, UR_SAVE, UR_CHART, UR_BUTTON1, UR_BUTTON2, UR_BUTTON3, UR_CONFIG, UR_SQL) VALUES ('b0c1d2e3f4a5b6c7d8e9f0a1b2c30016', 'a0b1c2d3e4f5a6b7c8d9e0f1a2b30016', '96f49b67181445e8895fab5cd00f1839', 'default', 17, 'N', 'N', 'Y', 'Y', 'Y', 'Y', 'N', 'N', 'N', 'N', 'Y', 'Y');
 INSERT INTO TNB_UI (UI_ID, UI_MID, UI_PARENT_ID, UI_NAME, UI_LANG_GB, UI_LANG_EN, UI_TYPE, UI_TREE_TYPE, UI_ACTIVE, UI_WFID, UI_INDEX, UI_CUSER) VALUES ('a0b1c2d3e4f5a6b7c8d9e0f1a2b30017', '5e1c0a8d7b2f4c6e9a3d1f0b2c4e6a80', '', '大数据', '大数据', '大数据', 17, 1, 'Y', '', 18, 'admin');
 INSERT INTO TNB_UI_ROLE (UR_ID, UR_UIID, UR_ROLE_ID, UR_ROLE_NAME, UR_INDEX, UR_START, UR_APPLY, UR_ADD, UR_MODIFY, UR_DEL, UR_SAVE, UR_CHART, UR_BUTTON1, UR_BUTTON2, UR_BUTTON3, UR_CONFIG, UR_SQL) VALUES ('b0c1d2e3f4a5b6c7d8e9f0a1b2c30017', 'a0b1c2d3e4f5a6b7c8d9e0f1a2b30017', '96f49b67181445e8895fab5cd00f1839', 'default', 18, 'N', 'N', 'Y', 'Y', 'Y', 'Y', 'N', 'N', 'N', 'N', 'Y', 'Y');
--- frmPicCut (UI_TYPE 8) queues uploaded images on TNB_IMAGE_LIST by path, flag (0 new, 1 taken, 2 cut) and date.
-ALTER TABLE TNB_IMAGE_LIST ADD COLUMN IL_PATH varchar(255) COLLATE NOCASE DEFAULT '';
-ALTER TABLE TNB_IMAGE_LIST ADD COLUMN IL_FLAG int DEFAULT 0;
-ALTER TABLE TNB_IMAGE_LIST ADD COLUMN IL_DATE datetime DEFAULT (datetime('now','localtime'));
 -- One entry type for the image pages (frmPicsType picks it, frmPics enters its fields).
 INSERT INTO TNB_IMAGE_DEFINE (IC_ID, IC_TYPE, IC_FIELD_NAME, IC_FIELD_TYPE, IC_INDEX, IC_ACTIVE, IC_IS_EMPTY) VALUES ('a1c2e3f4a5b6c7d8e9f0a1b2c3d40001', '发票', '发票号码', 'varchar', 1, 'Y', 'N'), ('a1c2e3f4a5b6c7d8e9f0a1b2c3d40002', '发票', '金额', 'decimal', 2, 'Y', 'N');
 -- The batch page (UI_TYPE 17): the rows to work on and the SQL run for each (@字段@ = the row's value).

@@ -12,7 +12,14 @@ Public Class LoginTests
         mFx = fx
     End Sub
 
+    ''' <summary>Runs the login on the tests' one UI thread (Ui.Run), where the background requests report back.</summary>
     Private Function Login(ByVal sUser As String, ByVal sPwd As String) As frmLoginSass
+        Dim r As frmLoginSass = Nothing
+        Ui.Run(mFx, Sub() r = Login1(sUser, sPwd))
+        Return r
+    End Function
+
+    Private Function Login1(ByVal sUser As String, ByVal sPwd As String) As frmLoginSass
         Array.Copy(mFx.SysParams, modBas.sysParams, 10)
         modBas.sysParams(1) = ""
         GALRETIX.Settings.Default.WebService = mFx.Host.Url
