@@ -206,7 +206,9 @@ Public Module modFunction
                 Dim sz As SizeF = g.MeasureString(sText, fs)
                 g.DrawString(sText, fs, br, 150 - sz.Width / 2, 205)
             End Using
-            bmp.Save(sFile, Imaging.ImageFormat.Png)
+            Using fs As FileStream = File.Create(sFile)
+                bmp.Save(fs, Imaging.ImageFormat.Png)
+            End Using
         End Using
         Return sFile
     End Function
