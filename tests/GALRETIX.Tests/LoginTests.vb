@@ -1,4 +1,4 @@
-' The client's login window (frmLoginSass) against the data service stand-in: its own query through
+﻿' The client's login window (frmLoginSass) against the data service stand-in: its own query through
 ' DatabaseBackDo lets the seeded admin in and answers a wrong password with the form's error text; and
 ' the site list it decrypts.
 Imports GALRETIX
@@ -27,7 +27,8 @@ Public Class LoginTests
         If modBas.G_Main Is Nothing Then modBas.G_Main = New frmMain
         Dim f As New frmLoginSass
         f.Show()
-        f.getConfigResult(FileServer.getDatabaseConnetString(modBas.sysParams, Nothing))
+        ' The form asks the service for its site list itself; its answer sets the database to log in to.
+        Ui.PumpUntil(Function() f.CheckEditSite1.Tag IsNot Nothing)
         f.ComboBoxEdit3.Text = sUser
         f.TextEdit1.Text = sPwd
         f.SimpleButton1.PerformClick()
