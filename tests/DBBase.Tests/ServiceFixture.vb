@@ -1,5 +1,5 @@
 ' The data service stand-in, started in this process on a free loopback port with its own data and
-' file folders (DBBase's and the client's tests).
+' file folders (DBBase's, MailEngine's and the client's tests).
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets

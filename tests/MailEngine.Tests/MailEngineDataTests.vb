@@ -8,14 +8,14 @@ Imports Xunit
 ' MailEngine's jobs that read and write data, through the data service stand-in (one fresh database per
 ' test), the mail server stand-in and the SMS stand-in on loopback.
 Public Class MailEngineDataTests
-    Implements IClassFixture(Of DataService), IDisposable
+    Implements IClassFixture(Of ServiceFixture), IDisposable
 
-    Private ReadOnly mWs As DataService
+    Private ReadOnly mWs As ServiceFixture
     Private ReadOnly mTmp As String = Path.Combine(Path.GetTempPath(), "mailengine_data_" & Guid.NewGuid.ToString("N"))
     Private ReadOnly mMail As MailServer.MailServer
     Private ReadOnly mSms As Sms.SmsServer
 
-    Public Sub New(ByVal ws As DataService)
+    Public Sub New(ByVal ws As ServiceFixture)
         mWs = ws
         Directory.CreateDirectory(mTmp)
         mMail = New MailServer.MailServer(Path.Combine(mTmp, "mailboxes"))
@@ -85,7 +85,7 @@ Public Class MailEngineDataTests
 
     <Fact>
     Public Sub SignMailWithSmsCodeArrivesAndGetMailListStoresIt()
-        Dim sp() As String = mWs.SysParams("mail_" & DBBase.basFunction.GetNewGUID())
+        Dim sp() As String = mWs.SysParams()
         AddRow(sp, "TNB_USER", "USER_ID", "U1", "USER_NAME", "reader", "USER_EMAIL", "reader@mail.test", "USER_MOBIL", "13800000002")
         Dim watch As String = Path.Combine(mTmp, "send.txt")
         File.WriteAllText(watch, "")
@@ -121,7 +121,7 @@ Public Class MailEngineDataTests
 
     <Fact>
     Public Sub FailedSmsBlocksTheMailForThatAddress()
-        Dim sp() As String = mWs.SysParams("mail_" & DBBase.basFunction.GetNewGUID())
+        Dim sp() As String = mWs.SysParams()
         AddRow(sp, "TNB_USER", "USER_ID", "U1", "USER_NAME", "reader", "USER_EMAIL", "reader@mail.test", "USER_MOBIL", "not-a-number")
         Dim watch As String = Path.Combine(mTmp, "send.txt")
         File.WriteAllText(watch, "")
@@ -135,7 +135,7 @@ Public Class MailEngineDataTests
 
     <Fact>
     Public Sub DueSmsReminderIsSentOnceAndStopped()
-        Dim sp() As String = mWs.SysParams("mail_" & DBBase.basFunction.GetNewGUID())
+        Dim sp() As String = mWs.SysParams()
         AddRow(sp, "TNB_REMIND", "NR_ID", "R1", "NR_CREATER", "admin", "NR_NAME", "续约提醒", "NR_CONTENT", "合同将于明天到期",
                "NR_MOBILE", "13800000003", "NR_DATE", DateTime.Now.AddDays(-1), "NR_FLAG", 0, "NR_TIPS_TYPE", 0, "NR_REPEAT", 0)
         Dim watch As String = Path.Combine(mTmp, "msg.txt")
@@ -149,7 +149,7 @@ Public Class MailEngineDataTests
 
     <Fact>
     Public Sub GetMailContentFillsThePendingRecordAndSavesAttachments()
-        Dim sp() As String = mWs.SysParams("mail_" & DBBase.basFunction.GetNewGUID())
+        Dim sp() As String = mWs.SysParams()
         Dim att As String = Path.Combine(mTmp, "note.txt")
         File.WriteAllText(att, "附件内容")
         Dim watch As String = Path.Combine(mTmp, "send.txt")
@@ -175,7 +175,7 @@ Public Class MailEngineDataTests
 
     <Fact>
     Public Sub SigningReplyWithWrongCodeIsNotSignedAndTheSignerIsWarnedBySms()
-        Dim sp() As String = mWs.SysParams("mail_" & DBBase.basFunction.GetNewGUID())
+        Dim sp() As String = mWs.SysParams()
         AddRow(sp, "TNB_SAFE_CODE", "SC_ID", "C1", "SC_DOC_ID", "DOC3", "SC_CODE", "123456", "SC_FLAG", 1, "SC_EMAIL", "reader@mail.test", "SC_MOBILE", "13800000004")
         Assert.Equal("1", ReplyAndFetch(sp, "安全码:[999999]"))
         Assert.Equal("DOC3", DBBase.AppDB.getDataSet(sp, "select MR_DOC_ID from TNB_MAIL_R where MR_SUBJECT='回复：签署'").Tables(0).Rows(0)(0).ToString)
@@ -186,7 +186,7 @@ Public Class MailEngineDataTests
 
     <Fact>
     Public Sub SigningReplyWithRightCodeSignsThePdf()
-        Dim sp() As String = mWs.SysParams("mail_" & DBBase.basFunction.GetNewGUID())
+        Dim sp() As String = mWs.SysParams()
         sp(5) = "mailengine_test_" & DBBase.basFunction.GetNewGUID()
         Try
             Dim pdf As String = Path.Combine(mTmp, "doc.pdf")
