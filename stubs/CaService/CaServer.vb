@@ -15,39 +15,18 @@ Imports Org.BouncyCastle.Security
 Imports Org.BouncyCastle.X509
 
 Public Class CaServer
+    Inherits HttpServer
     Private Const SoapNs As String = "http://schemas.xmlsoap.org/soap/envelope/"
     Private Const ServiceNs As String = "http://service.signsup/"
     ' The key the protocol encrypts the .pfx password with (the literal that stands in SZCA.Decrypt).
     Private Const PwdKey As String = "AES_KEY_16_CHARS"
-    Private ReadOnly mListener As New HttpListener
 
     ''' <summary>prefix: e.g. "http://127.0.0.1:8086/".</summary>
     Public Sub New(ByVal prefix As String)
-        mListener.Prefixes.Add(prefix)
+        MyBase.New(prefix)
     End Sub
 
-    Public Sub Start()
-        mListener.Start()
-        Dim t As New Thread(Sub()
-                                While mListener.IsListening
-                                    Try
-                                        Dim ctx As HttpListenerContext = mListener.GetContext()
-                                        ThreadPool.QueueUserWorkItem(Sub() Handle(ctx))
-                                    Catch ex As Exception
-                                        Exit While
-                                    End Try
-                                End While
-                            End Sub)
-        t.IsBackground = True
-        t.Start()
-    End Sub
-
-    Public Sub [Stop]()
-        mListener.Stop()
-        mListener.Close()
-    End Sub
-
-    Private Sub Handle(ByVal ctx As HttpListenerContext)
+    Protected Overrides Sub Handle(ByVal ctx As HttpListenerContext)
         Dim sOut As String
         Dim status As Integer = 200
         Try

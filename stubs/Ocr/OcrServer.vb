@@ -10,12 +10,12 @@ Imports System.Text
 Imports System.Threading
 
 Public Class OcrServer
-    Private ReadOnly mListener As New HttpListener
+    Inherits HttpServer
     Private ReadOnly mKeys As New Dictionary(Of String, String)
 
     ''' <summary>prefix: e.g. "http://127.0.0.1:8085/".</summary>
     Public Sub New(ByVal prefix As String)
-        mListener.Prefixes.Add(prefix)
+        MyBase.New(prefix)
     End Sub
 
     ''' <summary>Tells the server of an app (id and key): calls must then be signed with it.</summary>
@@ -23,28 +23,7 @@ Public Class OcrServer
         mKeys(appId) = appKey
     End Sub
 
-    Public Sub Start()
-        mListener.Start()
-        Dim t As New Thread(Sub()
-                                While mListener.IsListening
-                                    Try
-                                        Dim ctx As HttpListenerContext = mListener.GetContext()
-                                        ThreadPool.QueueUserWorkItem(Sub() Handle(ctx))
-                                    Catch ex As Exception
-                                        Exit While
-                                    End Try
-                                End While
-                            End Sub)
-        t.IsBackground = True
-        t.Start()
-    End Sub
-
-    Public Sub [Stop]()
-        mListener.Stop()
-        mListener.Close()
-    End Sub
-
-    Private Sub Handle(ByVal ctx As HttpListenerContext)
+    Protected Overrides Sub Handle(ByVal ctx As HttpListenerContext)
         Dim sOut As String
         Try
             Dim body As String

@@ -9,14 +9,14 @@ Imports System.Text
 Imports System.Threading
 
 Public Class SmsServer
-    Private ReadOnly mListener As New HttpListener
+    Inherits HttpServer
     Private ReadOnly mLogFile As String
     Private ReadOnly mKeys As New Dictionary(Of String, String)
     Private ReadOnly mLock As New Object
 
     ''' <summary>prefix: e.g. "http://127.0.0.1:8084/"; logFile: where the messages are recorded.</summary>
     Public Sub New(ByVal prefix As String, ByVal logFile As String)
-        mListener.Prefixes.Add(prefix)
+        MyBase.New(prefix)
         mLogFile = Path.GetFullPath(logFile)
         Dim dir As String = Path.GetDirectoryName(mLogFile)
         If dir <> "" Then Directory.CreateDirectory(dir)
@@ -33,28 +33,7 @@ Public Class SmsServer
         End Get
     End Property
 
-    Public Sub Start()
-        mListener.Start()
-        Dim t As New Thread(Sub()
-                                While mListener.IsListening
-                                    Try
-                                        Dim ctx As HttpListenerContext = mListener.GetContext()
-                                        ThreadPool.QueueUserWorkItem(Sub() Handle(ctx))
-                                    Catch ex As Exception
-                                        Exit While
-                                    End Try
-                                End While
-                            End Sub)
-        t.IsBackground = True
-        t.Start()
-    End Sub
-
-    Public Sub [Stop]()
-        mListener.Stop()
-        mListener.Close()
-    End Sub
-
-    Private Sub Handle(ByVal ctx As HttpListenerContext)
+    Protected Overrides Sub Handle(ByVal ctx As HttpListenerContext)
         Dim answer As String
         Try
             Dim q As Specialized.NameValueCollection = Web.HttpUtility.ParseQueryString(ctx.Request.Url.Query, Encoding.UTF8)

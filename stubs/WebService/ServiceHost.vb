@@ -2,16 +2,15 @@
 ' document/literal at its base address for the operations the client calls, with errors as SOAP
 ' faults, and serves the stored files by plain HTTP GET at base + relative path.
 Imports System.Net
-Imports System.Threading
 
 Public Class ServiceHost
+    Inherits HttpServer
 
     Public Shared FilesFolder As String = "Files"
     Public Shared Sites As String = ""
     Public Shared SiteServer As String = "server=127.0.0.1;uid=sa;pwd=sa"
     Public Shared SiteKey As String = ""
 
-    Private ReadOnly mListener As New HttpListener
     Private ReadOnly mRequests As New Dictionary(Of String, Type) From {
         {"ExecuteSql", GetType(ExecuteSqlRequest)}, {"ExecuteScalar", GetType(ExecuteScalarRequest)},
         {"GetDataSetTable", GetType(GetDataSetTableRequest)}, {"GetDataSetSql", GetType(GetDataSetSqlRequest)},
@@ -19,36 +18,11 @@ Public Class ServiceHost
         {"GetDatabaseConnect", GetType(GetDatabaseConnectRequest)}, {"UploadFile", GetType(UploadFileRequest)},
         {"GetFile", GetType(GetFileRequest)}}
 
-    Public ReadOnly Property Url As String
-
     Public Sub New(ByVal sUrl As String)
-        If Not sUrl.EndsWith("/") Then sUrl &= "/"
-        Url = sUrl
-        mListener.Prefixes.Add(sUrl)
+        MyBase.New(If(sUrl.EndsWith("/"), sUrl, sUrl & "/"))
     End Sub
 
-    Public Sub Start()
-        mListener.Start()
-        Dim t As New Thread(AddressOf Listen) With {.IsBackground = True}
-        t.Start()
-    End Sub
-
-    Public Sub [Stop]()
-        mListener.Close()
-    End Sub
-
-    Private Sub Listen()
-        While mListener.IsListening
-            Try
-                Dim ctx As HttpListenerContext = mListener.GetContext()
-                ThreadPool.QueueUserWorkItem(Sub() Handle(ctx))
-            Catch
-                Exit While
-            End Try
-        End While
-    End Sub
-
-    Private Sub Handle(ByVal ctx As HttpListenerContext)
+    Protected Overrides Sub Handle(ByVal ctx As HttpListenerContext)
         Try
             If ctx.Request.HttpMethod = "POST" Then
                 HandleSoap(ctx)
