@@ -25,7 +25,7 @@ Public Module modFunction
 
     ''' <summary>A new key: 32 hex digits without dashes.</summary>
     Public Function GetNewGUID() As String
-        Return Guid.NewGuid.ToString("N")
+        Return DBBase.basFunction.GetNewGUID()
     End Function
 
     Public Function getBooleanToYN(ByVal b As Boolean, Optional ByVal x As Boolean = False) As String
@@ -73,25 +73,28 @@ Public Module modFunction
     Public Function getConfigValue(ByVal sType As String, ByVal sKey As String, ByVal sUser As String) As String
         Dim ds As DataSet = Nothing
         If G_Main IsNot Nothing Then ds = G_Main.SystemConfigDS
-        If ds Is Nothing Then
-            ds = DBBase.AppDB.getDataSet(sysParams, "select CV_TYPE,CV_KEY,CV_VALUE,CV_USER from TNB_CONFIG where (CV_USER='' or CV_USER='" + CStr(sysParams(1)).Replace("'", "''") + "')", G_WS)
-        End If
+        If ds Is Nothing Then ds = getConfigRows()
+        Dim dr As DataRow = findConfigRow(ds, sType, sKey, sUser)
+        Return If(dr Is Nothing, "", dr("CV_VALUE").ToString)
+    End Function
+
+    ''' <summary>The TNB_CONFIG rows for everyone and for this user.</summary>
+    Private Function getConfigRows() As DataSet
+        Return DBBase.AppDB.getDataSet(sysParams, "select CV_ID,CV_TYPE,CV_KEY,CV_VALUE,CV_USER from TNB_CONFIG where (CV_USER='' or CV_USER='" + CStr(sysParams(1)).Replace("'", "''") + "')", G_WS)
+    End Function
+
+    ''' <summary>The first row of a type, key and user, or Nothing.</summary>
+    Private Function findConfigRow(ByVal ds As DataSet, ByVal sType As String, ByVal sKey As String, ByVal sUser As String) As DataRow
         For Each dr As DataRow In ds.Tables(0).Rows
-            If dr("CV_TYPE").ToString = sType And dr("CV_KEY").ToString = sKey And dr("CV_USER").ToString = sUser Then
-                Return dr("CV_VALUE").ToString
-            End If
+            If dr("CV_TYPE").ToString = sType And dr("CV_KEY").ToString = sKey And dr("CV_USER").ToString = sUser Then Return dr
         Next
-        Return ""
+        Return Nothing
     End Function
 
     ''' <summary>Writes a TNB_CONFIG value (adds the row when it is new) and refreshes the loaded rows.</summary>
     Public Sub saveConfigValue(ByVal sType As String, ByVal sKey As String, ByVal sValue As String, ByVal sUser As String, ByVal b As Boolean)
-        Dim ds As DataSet = DBBase.AppDB.getDataSet(sysParams, "select CV_ID,CV_TYPE,CV_KEY,CV_VALUE,CV_USER from TNB_CONFIG where (CV_USER='' or CV_USER='" + CStr(sysParams(1)).Replace("'", "''") + "')", G_WS)
+        Dim row As DataRow = findConfigRow(getConfigRows(), sType, sKey, sUser)
         Dim dsNew As DataSet = DBBase.AppDB.GetStruct(sysParams, "TNB_CONFIG", "", G_WS)
-        Dim row As DataRow = Nothing
-        For Each dr As DataRow In ds.Tables(0).Rows
-            If dr("CV_TYPE").ToString = sType And dr("CV_KEY").ToString = sKey And dr("CV_USER").ToString = sUser Then row = dr
-        Next
         If row Is Nothing Then
             Dim nr As DataRow = dsNew.Tables(0).NewRow
             nr("CV_ID") = GetNewGUID()
