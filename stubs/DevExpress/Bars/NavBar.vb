@@ -39,28 +39,6 @@ Namespace DevExpress.XtraNavBar
     Public Delegate Sub NavBarGroupEventHandler(sender As Object, e As NavBarGroupEventArgs)
     Public Delegate Sub NavBarLinkEventHandler(sender As Object, e As NavBarLinkEventArgs)
 
-    ' A list that tells its owner when it changes.
-    Public Class NavList(Of T)
-        Inherits List(Of T)
-        Friend Changed As Action
-        Public Shadows Sub Add(value As T)
-            MyBase.Add(value)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Public Shadows Sub AddRange(values As IEnumerable(Of T))
-            MyBase.AddRange(values)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Public Shadows Sub Clear()
-            MyBase.Clear()
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Public Shadows Sub Remove(value As T)
-            MyBase.Remove(value)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-    End Class
-
     Public Class NavElement
         Inherits Component
         Private mCaption As String = ""
@@ -121,7 +99,7 @@ Namespace DevExpress.XtraNavBar
             Me.New()
             Me.Caption = caption
         End Sub
-        Public ReadOnly Property ItemLinks As New NavList(Of NavBarItemLink)
+        Public ReadOnly Property ItemLinks As New DevExpress.Utils.ChangeList(Of NavBarItemLink)
         Public Property GroupStyle As NavBarGroupStyle
         Public Property GroupClientHeight As Integer
         Public Property ControlContainer As NavBarGroupControlContainer
@@ -176,8 +154,8 @@ Namespace DevExpress.XtraNavBar
             Items.Changed = AddressOf Rebuild
         End Sub
 
-        Public ReadOnly Property Groups As New NavList(Of NavBarGroup)
-        Public ReadOnly Property Items As New NavList(Of NavBarItem)
+        Public ReadOnly Property Groups As New DevExpress.Utils.ChangeList(Of NavBarGroup)
+        Public ReadOnly Property Items As New DevExpress.Utils.ChangeList(Of NavBarItem)
         Public ReadOnly Property OptionsNavPane As New NavPaneOptions()
         Public ReadOnly Property Appearance As New NavBarAppearances()
         Public Property PaintStyleKind As NavBarViewKind

@@ -62,20 +62,7 @@ Namespace DevExpress.XtraBars.Navigation
     End Class
 
     Public Class NavigationPageCollection
-        Inherits List(Of NavigationPageBase)
-        Friend Changed As Action
-        Public Shadows Sub Add(page As NavigationPageBase)
-            MyBase.Add(page)
-            Changed()
-        End Sub
-        Public Shadows Sub AddRange(pages As IEnumerable(Of NavigationPageBase))
-            MyBase.AddRange(pages)
-            Changed()
-        End Sub
-        Public Shadows Sub Remove(page As NavigationPageBase)
-            MyBase.Remove(page)
-            Changed()
-        End Sub
+        Inherits DevExpress.Utils.ChangeList(Of NavigationPageBase)
     End Class
 
     ' The tabs are the pages in the order of Pages; a page removed from Pages leaves the tabs.

@@ -41,25 +41,7 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class GalleryItemCollection
-        Inherits List(Of GalleryItem)
-        Friend Changed As Action
-        Public Shadows Function Add(item As GalleryItem) As Integer
-            MyBase.Add(item)
-            If Changed IsNot Nothing Then Changed()
-            Return Count - 1
-        End Function
-        Public Shadows Sub AddRange(items As IEnumerable(Of GalleryItem))
-            MyBase.AddRange(items)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Public Shadows Sub Clear()
-            MyBase.Clear()
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Public Shadows Sub Remove(item As GalleryItem)
-            MyBase.Remove(item)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
+        Inherits DevExpress.Utils.ChangeList(Of GalleryItem)
     End Class
 
     Public Class GalleryItemGroup
@@ -73,21 +55,7 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class GalleryGroupCollection
-        Inherits List(Of GalleryItemGroup)
-        Friend Changed As Action
-        Public Shadows Function Add(group As GalleryItemGroup) As Integer
-            MyBase.Add(group)
-            If Changed IsNot Nothing Then Changed()
-            Return Count - 1
-        End Function
-        Public Shadows Sub AddRange(groups As IEnumerable(Of GalleryItemGroup))
-            MyBase.AddRange(groups)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Public Shadows Sub Clear()
-            MyBase.Clear()
-            If Changed IsNot Nothing Then Changed()
-        End Sub
+        Inherits DevExpress.Utils.ChangeList(Of GalleryItemGroup)
     End Class
 
     Public Class GalleryItemClickEventArgs
@@ -320,20 +288,7 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class RecentItemCollection
-        Inherits List(Of RecentItemBase)
-        Friend Changed As Action
-        Public Shadows Sub Add(item As RecentItemBase)
-            MyBase.Add(item)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Public Shadows Sub AddRange(items As IEnumerable(Of RecentItemBase))
-            MyBase.AddRange(items)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Public Shadows Sub Clear()
-            MyBase.Clear()
-            If Changed IsNot Nothing Then Changed()
-        End Sub
+        Inherits DevExpress.Utils.ChangeList(Of RecentItemBase)
     End Class
 
     Public Class RecentStackPanel

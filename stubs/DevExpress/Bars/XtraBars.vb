@@ -160,20 +160,7 @@ Namespace DevExpress.XtraBars
 
     ' The links of a bar, sub-item or popup menu; the holder shows them again when they change.
     Public Class LinksInfo
-        Inherits List(Of LinkPersistInfo)
-        Friend Changed As Action
-        Public Shadows Sub Add(info As LinkPersistInfo)
-            MyBase.Add(info)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Public Shadows Sub AddRange(infos As IEnumerable(Of LinkPersistInfo))
-            MyBase.AddRange(infos)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Public Shadows Sub Clear()
-            MyBase.Clear()
-            If Changed IsNot Nothing Then Changed()
-        End Sub
+        Inherits DevExpress.Utils.ChangeList(Of LinkPersistInfo)
 
         ' Puts a view of each link into target, replacing the views that were there.
         Friend Sub Fill(target As ToolStripItemCollection, inMenu As Boolean)

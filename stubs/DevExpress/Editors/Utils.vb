@@ -1,6 +1,29 @@
 ' Stand-in for DevExpress.Utils (DevExpress WinForms suite, not served): appearance objects, image
 ' collections and tool tips that the client sets; visual settings are stored, tool tips show as text.
 Namespace DevExpress.Utils
+
+    ' A list that tells its owner when it changes (the stand-in's item, group, page and link lists).
+    Public Class ChangeList(Of T)
+        Inherits List(Of T)
+        Friend Changed As Action
+        Public Shadows Function Add(value As T) As Integer
+            MyBase.Add(value)
+            If Changed IsNot Nothing Then Changed()
+            Return Count - 1
+        End Function
+        Public Shadows Sub AddRange(values As IEnumerable(Of T))
+            MyBase.AddRange(values)
+            If Changed IsNot Nothing Then Changed()
+        End Sub
+        Public Shadows Sub Clear()
+            MyBase.Clear()
+            If Changed IsNot Nothing Then Changed()
+        End Sub
+        Public Shadows Sub Remove(value As T)
+            MyBase.Remove(value)
+            If Changed IsNot Nothing Then Changed()
+        End Sub
+    End Class
     Public Enum HorzAlignment
         [Default] = 0
         Near = 1
